@@ -1,0 +1,162 @@
+Option Strict On
+Option Explicit On 
+
+Imports System.Security.Cryptography
+Imports System.Text
+
+
+Module modSecurity
+
+    Private ReadOnly m_Rng As New RNGCryptoServiceProvider
+
+    'Returns a cryptographically strong random number in the range [0, 1).
+    Private Function SecureRnd() As Single
+        Dim bytes(3) As Byte
+        m_Rng.GetBytes(bytes)
+        Return CSng((BitConverter.ToUInt32(bytes, 0) >> 8) / 16777216.0)
+    End Function
+
+    Public Function GeneratePassword(ByVal bnCanContainCharacters As Boolean, ByVal bnLowerCase As Boolean, _
+                                     ByVal bnUpperCase As Boolean, ByVal bnContainDigits As Boolean, _
+                                     ByVal bnContainSymbols As Boolean, ByVal bnContainSpaces As Boolean, _
+                                     ByVal bnMustStartWithCharacter As Boolean, _
+                                     ByVal iLength As Integer) As String
+        Dim bMode As Boolean
+        Dim bnLastWasCharacter As Boolean
+        bMode = True
+        bnLastWasCharacter = False
+        Dim fRandom As Single
+
+        Dim sAvailableCharacters As String
+        Dim sAvailableConsonants As String
+        Dim sAvailableVowels As String
+
+        If bnCanContainCharacters Then
+            If bnLowerCase Then
+                sAvailableConsonants &= "bdfglmnpst"
+                sAvailableCharacters &= "bcdfghjklmnpqrstvwxyz"
+                sAvailableVowels &= "aeiou"
+            End If
+            If bnUpperCase Then
+                sAvailableConsonants &= "BDFGLMNPST"
+                sAvailableCharacters &= "BCDFGHJKLMNPQRSTVWXYZ"
+                sAvailableVowels &= "AEIOU"
+            End If
+        End If
+
+        If bnContainDigits Then
+            sAvailableCharacters &= "0123456789"
+            sAvailableVowels &= "10"
+        End If
+        If bnContainSymbols Then
+            sAvailableCharacters &= "`~#$%^&*()-_=+{]};:',<.>/?\"
+            sAvailableVowels &= "@![|"
+        End If
+        If bnContainSpaces Then
+            sAvailableCharacters &= " "
+        End If
+
+
+        Dim iDoubleChars As Integer
+
+        Debug.Print("pass=" & vbCrLf & "sAvailableConsonants=" & sAvailableConsonants & _
+                        vbCrLf & "sAvailableVowels=" & sAvailableVowels & _
+                        vbCrLf & "sAvailableCharacters=" & sAvailableCharacters)
+
+        Dim sPass As String = ""        'our generated password
+        Dim sSelect As String
+        Do Until sPass.Length >= iLength
+            fRandom = SecureRnd()
+            If Not sPass = "" And Not bMode = bnLastWasCharacter And fRandom < 0.15 Then
+                sSelect = Mid$(sAvailableConsonants, CInt(Len(sAvailableConsonants) * SecureRnd() + 1), 1)   ' pick 1 letter from this section
+                sSelect &= sSelect
+                iDoubleChars += 1
+                bnLastWasCharacter = True
+            ElseIf Not bMode = bnLastWasCharacter And fRandom < 0.95 Then
+                sSelect = Mid$(sAvailableCharacters, CInt(Len(sAvailableCharacters) * SecureRnd() + 1), 1)  ' pick 1 letter from this section
+                bnLastWasCharacter = True
+            Else
+                sSelect = Mid$(sAvailableVowels, CInt(Len(sAvailableVowels) * SecureRnd() + 1), 1)  ' pick 1 letter from this section
+                bnLastWasCharacter = False
+            End If
+            If sPass.Length = 0 Then
+                If bnMustStartWithCharacter Then
+                    If "abcdefghijklmnopqrstuvwxyzABCDEFGHIJKLMNOPQRSTUVWXYZ".IndexOf(sSelect) = -1 Then
+                        sSelect = ""
+                    End If
+                End If
+            End If
+            sPass &= sSelect
+
+        Loop
+        If Len(sPass) > iLength Then
+            sPass = sPass.Substring(0, iLength)
+        End If
+
+        Return sPass
+
+    End Function
+
+    Public Function ValidateSerialNumber(ByVal sName As String, ByVal sSerialNumber As String) As Boolean
+        Dim sDecryptedName As String
+
+        If sName.Length > 8 Then
+            sName = sName.Substring(0, 8)
+        ElseIf sName.Length < 8 Then
+            Dim iCount As Integer = 8 - sName.Length
+            Dim iFor As Integer
+            For iFor = 1 To iCount
+                sName = sName & CStr(iFor)
+            Next
+        End If
+
+        sSerialNumber = Replace(sSerialNumber, "-", "")
+        sDecryptedName = Decrypt(sSerialNumber, sName)
+
+        Return sDecryptedName.Equals(sName)
+
+    End Function
+
+
+    Public Function Decrypt(ByVal s As String, ByVal PublicKey As String) As String
+        Dim EncryptKey As String = "74A7730A"
+        Dim key As [Byte]()
+        Dim encryptedData As Byte()
+        Dim plainByte As Byte()
+
+        Try
+            If PublicKey.Length > 8 Then
+                PublicKey = PublicKey.Substring(0, 8)
+            ElseIf PublicKey.Length < 8 Then
+                Dim iCount As Integer = 8 - PublicKey.Length
+                Dim iFor As Integer
+                For iFor = 1 To iCount
+                    PublicKey = PublicKey & CStr(iFor)
+                Next
+            End If
+
+            'Translate the passwords into byte arrays since that is the format Rijndael deals with best.
+            key = New UnicodeEncoding().GetBytes(PublicKey)
+            encryptedData = New UnicodeEncoding().GetBytes(EncryptKey)
+
+            'Create a new instance of the Rijndael class.
+            Dim myRijndael As New RijndaelManaged
+
+            myRijndael.Key = key
+            myRijndael.IV = encryptedData
+
+            Dim decryptor As ICryptoTransform = myRijndael.CreateDecryptor
+            'Translate the encrypted string to a byte array
+            Dim cipherText As Byte() = System.Convert.FromBase64String(s)
+            'Decrypt the string into a byte array
+            plainByte = decryptor.TransformFinalBlock(cipherText, 0, cipherText.Length)
+
+            'Translate the decrypted byte array back to a string.
+            Return Encoding.UTF8.GetString(plainByte)
+
+        Catch
+            Return ("")
+        End Try
+    End Function
+
+End Module
