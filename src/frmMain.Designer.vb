@@ -1,0 +1,144 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmMain))
+        Me.msMain = New System.Windows.Forms.MenuStrip
+        Me.mnuFile = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuSecret = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuTools = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuHelp = New System.Windows.Forms.ToolStripMenuItem
+        Me.tsMain = New System.Windows.Forms.ToolStrip
+        Me.lvSecrets = New System.Windows.Forms.ListView
+        Me.ssMain = New System.Windows.Forms.StatusStrip
+        Me.tsslMessage = New System.Windows.Forms.ToolStripStatusLabel
+        Me.niMain = New System.Windows.Forms.NotifyIcon(Me.components)
+        Me.tmrStatus = New System.Windows.Forms.Timer(Me.components)
+        Me.msMain.SuspendLayout()
+        Me.ssMain.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'msMain
+        '
+        Me.msMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFile, Me.mnuSecret, Me.mnuTools, Me.mnuHelp})
+        Me.msMain.Location = New System.Drawing.Point(0, 0)
+        Me.msMain.Name = "msMain"
+        Me.msMain.Size = New System.Drawing.Size(632, 24)
+        Me.msMain.TabIndex = 0
+        '
+        'mnuFile
+        '
+        Me.mnuFile.Name = "mnuFile"
+        Me.mnuFile.Text = "&File"
+        '
+        'mnuSecret
+        '
+        Me.mnuSecret.Name = "mnuSecret"
+        Me.mnuSecret.Text = "&Secret"
+        '
+        'mnuTools
+        '
+        Me.mnuTools.Name = "mnuTools"
+        Me.mnuTools.Text = "&Tools"
+        '
+        'mnuHelp
+        '
+        Me.mnuHelp.Name = "mnuHelp"
+        Me.mnuHelp.Text = "&Help"
+        '
+        'tsMain
+        '
+        Me.tsMain.Location = New System.Drawing.Point(0, 24)
+        Me.tsMain.Name = "tsMain"
+        Me.tsMain.Size = New System.Drawing.Size(632, 25)
+        Me.tsMain.TabIndex = 1
+        '
+        'lvSecrets
+        '
+        Me.lvSecrets.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.lvSecrets.FullRowSelect = True
+        Me.lvSecrets.HideSelection = False
+        Me.lvSecrets.Location = New System.Drawing.Point(0, 49)
+        Me.lvSecrets.MultiSelect = False
+        Me.lvSecrets.Name = "lvSecrets"
+        Me.lvSecrets.Size = New System.Drawing.Size(632, 375)
+        Me.lvSecrets.TabIndex = 2
+        Me.lvSecrets.View = System.Windows.Forms.View.Details
+        '
+        'ssMain
+        '
+        Me.ssMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tsslMessage})
+        Me.ssMain.Location = New System.Drawing.Point(0, 424)
+        Me.ssMain.Name = "ssMain"
+        Me.ssMain.Size = New System.Drawing.Size(632, 22)
+        Me.ssMain.TabIndex = 3
+        '
+        'tsslMessage
+        '
+        Me.tsslMessage.Name = "tsslMessage"
+        Me.tsslMessage.Spring = True
+        Me.tsslMessage.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'niMain
+        '
+        Me.niMain.Icon = CType(resources.GetObject("niMain.Icon"), System.Drawing.Icon)
+        Me.niMain.Text = "Secret Caretaker"
+        '
+        'tmrStatus
+        '
+        Me.tmrStatus.Enabled = True
+        Me.tmrStatus.Interval = 1000
+        '
+        'frmMain
+        '
+        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
+        Me.ClientSize = New System.Drawing.Size(632, 446)
+        Me.Controls.Add(Me.lvSecrets)
+        Me.Controls.Add(Me.ssMain)
+        Me.Controls.Add(Me.tsMain)
+        Me.Controls.Add(Me.msMain)
+        Me.MainMenuStrip = Me.msMain
+        Me.Name = "frmMain"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.msMain.ResumeLayout(False)
+        Me.msMain.PerformLayout()
+        Me.ssMain.ResumeLayout(False)
+        Me.ssMain.PerformLayout()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+    Friend WithEvents msMain As System.Windows.Forms.MenuStrip
+    Friend WithEvents mnuFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSecret As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTools As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsMain As System.Windows.Forms.ToolStrip
+    Friend WithEvents lvSecrets As System.Windows.Forms.ListView
+    Friend WithEvents ssMain As System.Windows.Forms.StatusStrip
+    Friend WithEvents tsslMessage As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents niMain As System.Windows.Forms.NotifyIcon
+    Friend WithEvents tmrStatus As System.Windows.Forms.Timer
+
+End Class
