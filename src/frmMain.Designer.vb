@@ -25,6 +25,11 @@ Partial Class frmMain
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmMain))
         Me.msMain = New System.Windows.Forms.MenuStrip
         Me.mnuFile = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuFileNew = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuFileOpen = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuFileSave = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuFileSaveAs = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuFileMRUSeparator = New System.Windows.Forms.ToolStripSeparator
         Me.mnuSecret = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuTools = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuHelp = New System.Windows.Forms.ToolStripMenuItem
@@ -34,6 +39,8 @@ Partial Class frmMain
         Me.tsslMessage = New System.Windows.Forms.ToolStripStatusLabel
         Me.niMain = New System.Windows.Forms.NotifyIcon(Me.components)
         Me.tmrStatus = New System.Windows.Forms.Timer(Me.components)
+        Me.ofdMain = New System.Windows.Forms.OpenFileDialog
+        Me.sfdMain = New System.Windows.Forms.SaveFileDialog
         Me.msMain.SuspendLayout()
         Me.ssMain.SuspendLayout()
         Me.SuspendLayout()
@@ -48,8 +55,36 @@ Partial Class frmMain
         '
         'mnuFile
         '
+        Me.mnuFile.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFileNew, Me.mnuFileOpen, Me.mnuFileSave, Me.mnuFileSaveAs, Me.mnuFileMRUSeparator})
         Me.mnuFile.Name = "mnuFile"
         Me.mnuFile.Text = "&File"
+        '
+        'mnuFileNew
+        '
+        Me.mnuFileNew.Name = "mnuFileNew"
+        Me.mnuFileNew.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.N), System.Windows.Forms.Keys)
+        Me.mnuFileNew.Text = "&New"
+        '
+        'mnuFileOpen
+        '
+        Me.mnuFileOpen.Name = "mnuFileOpen"
+        Me.mnuFileOpen.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.O), System.Windows.Forms.Keys)
+        Me.mnuFileOpen.Text = "&Open..."
+        '
+        'mnuFileSave
+        '
+        Me.mnuFileSave.Name = "mnuFileSave"
+        Me.mnuFileSave.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
+        Me.mnuFileSave.Text = "&Save"
+        '
+        'mnuFileSaveAs
+        '
+        Me.mnuFileSaveAs.Name = "mnuFileSaveAs"
+        Me.mnuFileSaveAs.Text = "Save &As..."
+        '
+        'mnuFileMRUSeparator
+        '
+        Me.mnuFileMRUSeparator.Name = "mnuFileMRUSeparator"
         '
         'mnuSecret
         '
@@ -109,6 +144,15 @@ Partial Class frmMain
         Me.tmrStatus.Enabled = True
         Me.tmrStatus.Interval = 1000
         '
+        'ofdMain
+        '
+        Me.ofdMain.Filter = "Secret files (*.sct)|*.sct|All files (*.*)|*.*"
+        '
+        'sfdMain
+        '
+        Me.sfdMain.DefaultExt = "sct"
+        Me.sfdMain.Filter = "Secret files (*.sct)|*.sct|All files (*.*)|*.*"
+        '
         'frmMain
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
@@ -131,6 +175,11 @@ Partial Class frmMain
 
     Friend WithEvents msMain As System.Windows.Forms.MenuStrip
     Friend WithEvents mnuFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFileNew As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFileOpen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFileSave As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFileSaveAs As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFileMRUSeparator As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents mnuSecret As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuTools As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuHelp As System.Windows.Forms.ToolStripMenuItem
@@ -140,5 +189,7 @@ Partial Class frmMain
     Friend WithEvents tsslMessage As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents niMain As System.Windows.Forms.NotifyIcon
     Friend WithEvents tmrStatus As System.Windows.Forms.Timer
+    Friend WithEvents ofdMain As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents sfdMain As System.Windows.Forms.SaveFileDialog
 
 End Class

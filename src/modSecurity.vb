@@ -159,4 +159,38 @@ Module modSecurity
         End Try
     End Function
 
+    '-----------------------------------------------
+    ' The workspace file's cipher. The key is derived from the whole password with a random salt;
+    ' the salt and a random IV stand in front of the encrypted text.
+    Public Function EncryptString(ByVal sText As String, ByVal sPassword As String) As String
+        Dim salt(15) As Byte
+        m_Rng.GetBytes(salt)
+        Dim aRijndael As New RijndaelManaged
+        aRijndael.Key = New Rfc2898DeriveBytes(sPassword, salt, 10000).GetBytes(32)
+        aRijndael.GenerateIV()
+
+        Dim plainByte As Byte() = Encoding.UTF8.GetBytes(sText)
+        Dim cipherText As Byte() = aRijndael.CreateEncryptor.TransformFinalBlock(plainByte, 0, plainByte.Length)
+        Dim result(32 + cipherText.Length - 1) As Byte
+        salt.CopyTo(result, 0)
+        aRijndael.IV.CopyTo(result, 16)
+        cipherText.CopyTo(result, 32)
+        Return Convert.ToBase64String(result)
+    End Function
+
+    ' Throws where the text is not of EncryptString, and mostly where the password is wrong.
+    Public Function DecryptString(ByVal sText As String, ByVal sPassword As String) As String
+        Dim data As Byte() = Convert.FromBase64String(sText)
+        Dim salt(15) As Byte
+        Dim iv(15) As Byte
+        Array.Copy(data, 0, salt, 0, 16)
+        Array.Copy(data, 16, iv, 0, 16)
+        Dim aRijndael As New RijndaelManaged
+        aRijndael.Key = New Rfc2898DeriveBytes(sPassword, salt, 10000).GetBytes(32)
+        aRijndael.IV = iv
+
+        Dim plainByte As Byte() = aRijndael.CreateDecryptor.TransformFinalBlock(data, 32, data.Length - 32)
+        Return Encoding.UTF8.GetString(plainByte)
+    End Function
+
 End Module

@@ -9,8 +9,19 @@ Friend Module TestSupport
     ' Options as on a first run, loaded as Sub Main loads them. Mono's store lacks the Run key
     ' that Windows always has, so it is made first.
     Friend Sub NewOptions()
+        For Each aTimer As Timer In m_Answers
+            aTimer.Dispose()
+        Next
+        m_Answers.Clear()
         Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run").Close()
-        Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree(SettingsKey, False)
+        ' Emptied value by value: Mono's store can fail to delete a key that is not yet on disk.
+        Dim aSettings As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(SettingsKey)
+        For Each sSection As String In aSettings.GetSubKeyNames
+            Dim aSection As Microsoft.Win32.RegistryKey = aSettings.OpenSubKey(sSection, True)
+            For Each sValue As String In aSection.GetValueNames
+                aSection.DeleteValue(sValue)
+            Next
+        Next
         Clipboard.SetDataObject("", True)
         SetLastMessage("")
         g_AppOptions = New cOptions
@@ -37,25 +48,51 @@ Friend Module TestSupport
         Return oSecret
     End Function
 
+    Private m_Answers As New List(Of Timer)
+
     ' Answers the next dialog of type T that opens: a timer of this thread finds it while the
     ' dialog runs its own message loop.
     Friend Sub Answer(Of T As Form)(ByVal aAnswer As Action(Of T))
+        AnswerWhere(Function(f) TypeOf f Is T, Sub(f) aAnswer(CType(f, T)))
+    End Sub
+
+    ' Clicks this button in the next message box; the function returned tells the box's title.
+    Friend Function AnswerMessage(ByVal sButton As String) As Func(Of String)
+        Dim sTitle As String = Nothing
+        AnswerWhere(Function(f) f.GetType.Name = "MessageBoxForm",
+                    Sub(f)
+                        sTitle = f.Text
+                        f.Controls.OfType(Of Button).First(Function(b) b.Text = sButton).PerformClick()
+                    End Sub)
+        Return Function() sTitle
+    End Function
+
+    ' Answers the unlock dialog with this password.
+    Friend Sub AnswerPassword(ByVal sPassword As String)
+        Answer(Of frmUnlock)(Sub(f)
+                                 f.tbPassword.Text = sPassword
+                                 f.btnOK.PerformClick()
+                             End Sub)
+    End Sub
+
+    Private Sub AnswerWhere(ByVal aFits As Func(Of Form, Boolean), ByVal aAnswer As Action(Of Form))
         Dim aTimer As New Timer
         aTimer.Interval = 50
         AddHandler aTimer.Tick, Sub()
-                                    Dim aForm As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Visible)
+                                    Dim aForm As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso aFits(f))
                                     If aForm Is Nothing Then Return
-                                    aTimer.Dispose()
+                                    aTimer.Stop()
+                                    m_Answers.Remove(aTimer)
                                     aAnswer(aForm)
                                 End Sub
+        m_Answers.Add(aTimer)
         aTimer.Start()
     End Sub
 
-    ' Clicks the button with this text in the next message box, and returns what it said.
-    Friend Function AnswerMessage(ByVal sButton As String) As Func(Of String)
-        Dim sText As String = Nothing
-        Answer(Of Form)(Sub(f) Return)
-        Return Function() sText
+    Friend Function TempFile(ByVal sName As String) As String
+        Dim sFile As String = Path.Combine(Path.GetTempPath, "secretcaretaker-" & sName)
+        File.Delete(sFile)
+        Return sFile
     End Function
 
     ' Pumps messages for a while, so timers and other threads can act.
