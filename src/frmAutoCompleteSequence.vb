@@ -81,13 +81,14 @@ Public Class frmAutoCompleteSequence
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         CancelPressed = False
-        ' Hide rather than Close keeps the form alive so the caller can still read ActionSequence.
-        Me.Hide()
+        ' Closing a modal dialog does not dispose it, so the caller can still read ActionSequence;
+        ' unlike Hide, it also enables the calling window again on Mono.
+        Me.Close()
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         CancelPressed = True
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub btnAutoSequenceInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAutoSequenceInfo.Click

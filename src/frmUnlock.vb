@@ -32,7 +32,7 @@ Public Class frmUnlock
             epUnlock.SetError(tbPassword, "")
             CancelPressed = False
             ReturnSecretPassword = tbPassword.Text
-            Me.Hide()
+            Me.Close()
         End If
     End Sub
 
@@ -40,7 +40,7 @@ Public Class frmUnlock
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         CancelPressed = True
         ReturnSecretPassword = ""
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub btnHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHelp.Click
