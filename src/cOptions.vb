@@ -8,14 +8,14 @@ Public Class cOptions
     Public SaveWindowsSizeAndPositionOnExit As Boolean  ' Record the Height,Width, and Location for next runtime.
     Public ConfirmDeleteSecret As Boolean               ' Ask before deleting a secret
     Public ConfirmProgramExit As Boolean                ' Ask before exiting a secret
-    Public DoubleClickAction As Integer                 ' 0= Default action as specified in Secret.Method
-    '                                                   ' 1= Copy Username to clipboard
-    '                                                   ' 2= Copy Password to clipboard
-    '                                                   ' 3= Do the URL/AutoComplete
-    Public EscapeKeypressAction As Integer              ' 0= Default action as specified in Secret.Method
-    '                                                   ' 1= Copy Username to clipboard
-    '                                                   ' 2= Copy Password to clipboard
-    '                                                   ' 3= Do the URL/AutoComplete
+    Public DoubleClickAction As Integer                 ' 0= Show the secret
+    '                                                   ' 1= Copy Password to clipboard
+    '                                                   ' 2= Copy Username to clipboard
+    '                                                   ' 3= Open the URL
+    '                                                   ' 4= Do the AutoComplete
+    Public EscapeKeypressAction As Integer              ' 0= Do nothing
+    '                                                   ' 1= Minimize the application
+    '                                                   ' 2= Exit the application
     Public AlwaysOnTop As Boolean                       ' Show the app on top of all other windows
     Public AutoSaveWhenExit As Boolean                  ' Automaticly save file when closing
     Public LoadOnStartup As Boolean                     ' Run this at startup
@@ -81,7 +81,7 @@ Public Class cOptions
         LockWhenMinimized = CBool(GetSetting(AppName, "Settings", "LockWhenMinimized", "-1"))
         ConfirmDeleteSecret = CBool(GetSetting(AppName, "Settings", "ConfirmDeleteSecret", "-1"))
         ConfirmProgramExit = CBool(GetSetting(AppName, "Settings", "ConfirmProgramExit", "-1"))
-        ' 0 to 3 as listed at the field declaration. The value is not range-checked here.
+        ' Positions as listed at the field declarations. The value is not range-checked here.
         DoubleClickAction = CInt(GetSetting(AppName, "Settings", "DoubleClickAction", "0"))
         EscapeKeypressAction = CInt(GetSetting(AppName, "Settings", "EscapeKeypressAction", "0"))
         AlwaysOnTop = CBool(GetSetting(AppName, "Settings", "AlwaysOnTop", "0"))

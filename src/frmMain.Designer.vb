@@ -31,6 +31,22 @@ Partial Class frmMain
         Me.mnuFileSaveAs = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuFileMRUSeparator = New System.Windows.Forms.ToolStripSeparator
         Me.mnuSecret = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuSecretNew = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuSecretEdit = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuSecretDelete = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuSecretSeparator = New System.Windows.Forms.ToolStripSeparator
+        Me.mnuSecretCopyUserName = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuSecretCopyPassword = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuSecretOpenURL = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuSecretAutoComplete = New System.Windows.Forms.ToolStripMenuItem
+        Me.tsbNew = New System.Windows.Forms.ToolStripButton
+        Me.tsbEdit = New System.Windows.Forms.ToolStripButton
+        Me.tsbDelete = New System.Windows.Forms.ToolStripButton
+        Me.tsbSeparator = New System.Windows.Forms.ToolStripSeparator
+        Me.tsbCopyUserName = New System.Windows.Forms.ToolStripButton
+        Me.tsbCopyPassword = New System.Windows.Forms.ToolStripButton
+        Me.tsbOpenURL = New System.Windows.Forms.ToolStripButton
+        Me.tsbAutoComplete = New System.Windows.Forms.ToolStripButton
         Me.mnuTools = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuHelp = New System.Windows.Forms.ToolStripMenuItem
         Me.tsMain = New System.Windows.Forms.ToolStrip
@@ -88,8 +104,53 @@ Partial Class frmMain
         '
         'mnuSecret
         '
+        Me.mnuSecret.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSecretNew, Me.mnuSecretEdit, Me.mnuSecretDelete, Me.mnuSecretSeparator, Me.mnuSecretCopyUserName, Me.mnuSecretCopyPassword, Me.mnuSecretOpenURL, Me.mnuSecretAutoComplete})
         Me.mnuSecret.Name = "mnuSecret"
         Me.mnuSecret.Text = "&Secret"
+        '
+        'mnuSecretNew
+        '
+        Me.mnuSecretNew.Name = "mnuSecretNew"
+        Me.mnuSecretNew.ShortcutKeys = System.Windows.Forms.Keys.Insert
+        Me.mnuSecretNew.Text = "&New..."
+        '
+        'mnuSecretEdit
+        '
+        Me.mnuSecretEdit.Name = "mnuSecretEdit"
+        Me.mnuSecretEdit.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.E), System.Windows.Forms.Keys)
+        Me.mnuSecretEdit.Text = "&Edit..."
+        '
+        'mnuSecretDelete
+        '
+        Me.mnuSecretDelete.Name = "mnuSecretDelete"
+        Me.mnuSecretDelete.ShortcutKeys = System.Windows.Forms.Keys.Delete
+        Me.mnuSecretDelete.Text = "&Delete"
+        '
+        'mnuSecretSeparator
+        '
+        Me.mnuSecretSeparator.Name = "mnuSecretSeparator"
+        '
+        'mnuSecretCopyUserName
+        '
+        Me.mnuSecretCopyUserName.Name = "mnuSecretCopyUserName"
+        Me.mnuSecretCopyUserName.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.U), System.Windows.Forms.Keys)
+        Me.mnuSecretCopyUserName.Text = "Copy &User Name"
+        '
+        'mnuSecretCopyPassword
+        '
+        Me.mnuSecretCopyPassword.Name = "mnuSecretCopyPassword"
+        Me.mnuSecretCopyPassword.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.P), System.Windows.Forms.Keys)
+        Me.mnuSecretCopyPassword.Text = "Copy &Password"
+        '
+        'mnuSecretOpenURL
+        '
+        Me.mnuSecretOpenURL.Name = "mnuSecretOpenURL"
+        Me.mnuSecretOpenURL.Text = "&Open URL"
+        '
+        'mnuSecretAutoComplete
+        '
+        Me.mnuSecretAutoComplete.Name = "mnuSecretAutoComplete"
+        Me.mnuSecretAutoComplete.Text = "&Auto Complete"
         '
         'mnuTools
         '
@@ -103,10 +164,57 @@ Partial Class frmMain
         '
         'tsMain
         '
+        Me.tsMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tsbNew, Me.tsbEdit, Me.tsbDelete, Me.tsbSeparator, Me.tsbCopyUserName, Me.tsbCopyPassword, Me.tsbOpenURL, Me.tsbAutoComplete})
         Me.tsMain.Location = New System.Drawing.Point(0, 24)
         Me.tsMain.Name = "tsMain"
         Me.tsMain.Size = New System.Drawing.Size(632, 25)
         Me.tsMain.TabIndex = 1
+        '
+        'tsbNew
+        '
+        Me.tsbNew.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.tsbNew.Name = "tsbNew"
+        Me.tsbNew.Text = "New"
+        '
+        'tsbEdit
+        '
+        Me.tsbEdit.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.tsbEdit.Name = "tsbEdit"
+        Me.tsbEdit.Text = "Edit"
+        '
+        'tsbDelete
+        '
+        Me.tsbDelete.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.tsbDelete.Name = "tsbDelete"
+        Me.tsbDelete.Text = "Delete"
+        '
+        'tsbSeparator
+        '
+        Me.tsbSeparator.Name = "tsbSeparator"
+        '
+        'tsbCopyUserName
+        '
+        Me.tsbCopyUserName.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.tsbCopyUserName.Name = "tsbCopyUserName"
+        Me.tsbCopyUserName.Text = "Copy User Name"
+        '
+        'tsbCopyPassword
+        '
+        Me.tsbCopyPassword.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.tsbCopyPassword.Name = "tsbCopyPassword"
+        Me.tsbCopyPassword.Text = "Copy Password"
+        '
+        'tsbOpenURL
+        '
+        Me.tsbOpenURL.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.tsbOpenURL.Name = "tsbOpenURL"
+        Me.tsbOpenURL.Text = "Open URL"
+        '
+        'tsbAutoComplete
+        '
+        Me.tsbAutoComplete.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.tsbAutoComplete.Name = "tsbAutoComplete"
+        Me.tsbAutoComplete.Text = "Auto Complete"
         '
         'lvSecrets
         '
@@ -181,9 +289,25 @@ Partial Class frmMain
     Friend WithEvents mnuFileSaveAs As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuFileMRUSeparator As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents mnuSecret As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSecretNew As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSecretEdit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSecretDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSecretSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuSecretCopyUserName As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSecretCopyPassword As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSecretOpenURL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSecretAutoComplete As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuTools As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuHelp As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tsMain As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsbNew As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbEdit As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbDelete As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbCopyUserName As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbCopyPassword As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbOpenURL As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbAutoComplete As System.Windows.Forms.ToolStripButton
     Friend WithEvents lvSecrets As System.Windows.Forms.ListView
     Friend WithEvents ssMain As System.Windows.Forms.StatusStrip
     Friend WithEvents tsslMessage As System.Windows.Forms.ToolStripStatusLabel
