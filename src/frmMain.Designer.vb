@@ -30,6 +30,16 @@ Partial Class frmMain
         Me.mnuFileSave = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuFileSaveAs = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuFileMRUSeparator = New System.Windows.Forms.ToolStripSeparator
+        Me.mnuFileSeparator1 = New System.Windows.Forms.ToolStripSeparator
+        Me.mnuFileExport = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuFileExportHTML = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuFileExportXML = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuFileExportCSV = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuFilePrintPreview = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuFilePrint = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuToolsOptions = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuHelpRegister = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuHelpAbout = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuSecret = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuSecretNew = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuSecretEdit = New System.Windows.Forms.ToolStripMenuItem
@@ -57,6 +67,9 @@ Partial Class frmMain
         Me.tmrStatus = New System.Windows.Forms.Timer(Me.components)
         Me.ofdMain = New System.Windows.Forms.OpenFileDialog
         Me.sfdMain = New System.Windows.Forms.SaveFileDialog
+        Me.sfdExport = New System.Windows.Forms.SaveFileDialog
+        Me.ppdMain = New System.Windows.Forms.PrintPreviewDialog
+        Me.pdMain = New System.Windows.Forms.PrintDialog
         Me.msMain.SuspendLayout()
         Me.ssMain.SuspendLayout()
         Me.SuspendLayout()
@@ -71,7 +84,7 @@ Partial Class frmMain
         '
         'mnuFile
         '
-        Me.mnuFile.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFileNew, Me.mnuFileOpen, Me.mnuFileSave, Me.mnuFileSaveAs, Me.mnuFileMRUSeparator})
+        Me.mnuFile.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFileNew, Me.mnuFileOpen, Me.mnuFileSave, Me.mnuFileSaveAs, Me.mnuFileSeparator1, Me.mnuFileExport, Me.mnuFilePrintPreview, Me.mnuFilePrint, Me.mnuFileMRUSeparator})
         Me.mnuFile.Name = "mnuFile"
         Me.mnuFile.Text = "&File"
         '
@@ -101,6 +114,56 @@ Partial Class frmMain
         'mnuFileMRUSeparator
         '
         Me.mnuFileMRUSeparator.Name = "mnuFileMRUSeparator"
+        '
+        'mnuFileSeparator1
+        '
+        Me.mnuFileSeparator1.Name = "mnuFileSeparator1"
+        '
+        'mnuFileExport
+        '
+        Me.mnuFileExport.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFileExportHTML, Me.mnuFileExportXML, Me.mnuFileExportCSV})
+        Me.mnuFileExport.Name = "mnuFileExport"
+        Me.mnuFileExport.Text = "&Export"
+        '
+        'mnuFileExportHTML
+        '
+        Me.mnuFileExportHTML.Name = "mnuFileExportHTML"
+        Me.mnuFileExportHTML.Text = "&HTML..."
+        '
+        'mnuFileExportXML
+        '
+        Me.mnuFileExportXML.Name = "mnuFileExportXML"
+        Me.mnuFileExportXML.Text = "&XML..."
+        '
+        'mnuFileExportCSV
+        '
+        Me.mnuFileExportCSV.Name = "mnuFileExportCSV"
+        Me.mnuFileExportCSV.Text = "&CSV..."
+        '
+        'mnuFilePrintPreview
+        '
+        Me.mnuFilePrintPreview.Name = "mnuFilePrintPreview"
+        Me.mnuFilePrintPreview.Text = "Print Pre&view..."
+        '
+        'mnuFilePrint
+        '
+        Me.mnuFilePrint.Name = "mnuFilePrint"
+        Me.mnuFilePrint.Text = "&Print..."
+        '
+        'mnuToolsOptions
+        '
+        Me.mnuToolsOptions.Name = "mnuToolsOptions"
+        Me.mnuToolsOptions.Text = "&Options..."
+        '
+        'mnuHelpRegister
+        '
+        Me.mnuHelpRegister.Name = "mnuHelpRegister"
+        Me.mnuHelpRegister.Text = "&Register..."
+        '
+        'mnuHelpAbout
+        '
+        Me.mnuHelpAbout.Name = "mnuHelpAbout"
+        Me.mnuHelpAbout.Text = "&About..."
         '
         'mnuSecret
         '
@@ -154,11 +217,13 @@ Partial Class frmMain
         '
         'mnuTools
         '
+        Me.mnuTools.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuToolsOptions})
         Me.mnuTools.Name = "mnuTools"
         Me.mnuTools.Text = "&Tools"
         '
         'mnuHelp
         '
+        Me.mnuHelp.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuHelpRegister, Me.mnuHelpAbout})
         Me.mnuHelp.Name = "mnuHelp"
         Me.mnuHelp.Text = "&Help"
         '
@@ -261,6 +326,15 @@ Partial Class frmMain
         Me.sfdMain.DefaultExt = "sct"
         Me.sfdMain.Filter = "Secret files (*.sct)|*.sct|All files (*.*)|*.*"
         '
+        'sfdExport
+        '
+        Me.sfdExport.Title = "Export"
+        '
+        'ppdMain
+        '
+        Me.ppdMain.ClientSize = New System.Drawing.Size(600, 500)
+        Me.ppdMain.Name = "ppdMain"
+        '
         'frmMain
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
@@ -288,6 +362,16 @@ Partial Class frmMain
     Friend WithEvents mnuFileSave As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuFileSaveAs As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuFileMRUSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuFileSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuFileExport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFileExportHTML As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFileExportXML As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFileExportCSV As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFilePrintPreview As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFilePrint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuToolsOptions As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpRegister As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpAbout As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuSecret As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuSecretNew As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuSecretEdit As System.Windows.Forms.ToolStripMenuItem
@@ -315,5 +399,8 @@ Partial Class frmMain
     Friend WithEvents tmrStatus As System.Windows.Forms.Timer
     Friend WithEvents ofdMain As System.Windows.Forms.OpenFileDialog
     Friend WithEvents sfdMain As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents sfdExport As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents ppdMain As System.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents pdMain As System.Windows.Forms.PrintDialog
 
 End Class

@@ -67,6 +67,25 @@ Friend Module TestSupport
         Return Function() sTitle
     End Function
 
+    ' Types the file name into the next file dialog and confirms it.
+    Friend Sub AnswerFileDialog(ByVal sFileName As String)
+        AnswerWhere(Function(f) f.GetType.Name = "DialogForm",
+                    Sub(f)
+                        f.Controls.OfType(Of ComboBox).First(Function(c) c.Text = "").Text = sFileName
+                        f.Controls.OfType(Of Button).First(Function(b) b.Text = "Save").PerformClick()
+                    End Sub)
+    End Sub
+
+    ' Types the text into the next input box and confirms it, once the next answer is set.
+    Friend Sub AnswerInput(ByVal sText As String, ByVal aNext As Action)
+        AnswerWhere(Function(f) f.Controls.OfType(Of TextBox).Any AndAlso f.Controls.OfType(Of Button).Any(Function(b) b.Text = "OK"),
+                    Sub(f)
+                        f.Controls.OfType(Of TextBox).First.Text = sText
+                        aNext()
+                        f.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
+                    End Sub)
+    End Sub
+
     ' Answers the unlock dialog with this password.
     Friend Sub AnswerPassword(ByVal sPassword As String)
         Answer(Of frmUnlock)(Sub(f)

@@ -1,0 +1,95 @@
+Imports System.Drawing.Printing
+
+Public Class ToolsTests
+
+    <Fact>
+    Public Sub ConfirmedOptionsAreStoredAndShownCancelledAreNot()
+        Dim aMain As frmMain = StartMain()
+        aMain.Workspace.Add("a", NewSecret("a", 20))
+        Answer(Of frmOptions)(Sub(f)
+                                  f.cbConfirmDeleteSecret.Checked = False
+                                  f.nudClearClipboardSeconds.Text = "45"
+                                  f.btnExpiredPasswordColor.BackColor = Color.Blue
+                                  f.cbColumn_URL.Checked = False
+                                  f.btnOK.PerformClick()
+                              End Sub)
+        aMain.mnuToolsOptions.PerformClick()
+        Dim aStored As New cOptions
+        Assert.False(aStored.ConfirmDeleteSecret)
+        Assert.Equal(45, aStored.ClearClipboardSeconds)
+        Assert.Equal(Color.Blue.ToArgb, aStored.Color_ExpiredPassword.ToArgb)
+        Assert.False(aStored.Column_URL)
+        Assert.DoesNotContain("URL", aMain.lvSecrets.Columns.Cast(Of ColumnHeader).Select(Function(c) c.Text))
+        Assert.Equal(6, aMain.lvSecrets.Items(0).SubItems.Count)
+
+        Answer(Of frmOptions)(Sub(f)
+                                  f.cbConfirmDeleteSecret.Checked = True
+                                  f.cbColumn_URL.Checked = True
+                                  f.btnCancel.PerformClick()
+                              End Sub)
+        aMain.mnuToolsOptions.PerformClick()
+        Assert.False(g_AppOptions.ConfirmDeleteSecret)
+        Assert.False(New cOptions().Column_URL)
+        Assert.Equal(6, aMain.lvSecrets.Columns.Count)
+        aMain.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub AboutShowsSharewareAndAWrongSerialNumberRegistersNothing()
+        Dim aMain As frmMain = StartMain()
+        Dim sShareware As String = Nothing
+        Answer(Of frmAbout)(Sub(f)
+                                sShareware = f.labShareware.Text & " " & f.lbVersion.Text
+                                f.btnOK.PerformClick()
+                            End Sub)
+        aMain.mnuHelpAbout.PerformClick()
+        Assert.Equal("SHAREWARE Version 1.0.0.0", sShareware)
+
+        Dim aTitle As Func(Of String) = Nothing
+        AnswerInput("Jane Doe", Sub() AnswerInput("QUJDREVGR0hJSktMTU5PUA==", Sub() aTitle = AnswerMessage("OK")))
+        aMain.mnuHelpRegister.PerformClick()
+        Assert.Equal("Register", aTitle())
+        Assert.False(g_AppOptions.IsRegistered)
+        Assert.Equal("", GetSetting(Application.ProductName, "Settings", "RegistrationName"))
+        Assert.Equal("", GetSetting(Application.ProductName, "Settings", "RegistrationKey"))
+        aMain.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub ExportsWriteTheGeneratedText()
+        Dim aMain As frmMain = StartMain()
+        aMain.Workspace.Add("a", NewSecret("a", 20))
+        Dim aExports As New Dictionary(Of ToolStripMenuItem, String) From {
+            {aMain.mnuFileExportHTML, aMain.Workspace.GenerateHTML},
+            {aMain.mnuFileExportXML, aMain.Workspace.GenerateXML},
+            {aMain.mnuFileExportCSV, aMain.Workspace.GenerateCSV}}
+        For Each aExport As KeyValuePair(Of ToolStripMenuItem, String) In aExports
+            Dim sFile As String = TempFile("export." & aExport.Key.Name.Substring(13).ToLower)
+            AnswerFileDialog(sFile)
+            aExport.Key.PerformClick()
+            Assert.Equal(aExport.Value, File.ReadAllText(sFile))
+        Next
+        aMain.Dispose()
+    End Sub
+
+    Private Function PageCount(ByVal iSecrets As Integer) As Integer
+        NewOptions()
+        Dim aSecrets As New Secrets
+        Dim i As Integer
+        For i = 1 To iSecrets
+            aSecrets.Add("s" & i, NewSecret("s" & i, 20))
+        Next
+        Dim aController As New PreviewPrintController
+        Dim aDocument As New SecretsPrintDocument(aSecrets)
+        aDocument.PrintController = aController
+        aDocument.Print()
+        Return aController.GetPreviewPageInfo.Length
+    End Function
+
+    <Fact>
+    Public Sub PrintMakesPagesAsTheListNeeds()
+        Assert.Equal(1, PageCount(2))
+        Assert.True(PageCount(12) > 1)
+    End Sub
+
+End Class
