@@ -31,6 +31,10 @@ Partial Class frmMain
         Me.mnuFileSaveAs = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuFileMRUSeparator = New System.Windows.Forms.ToolStripSeparator
         Me.mnuFileSeparator1 = New System.Windows.Forms.ToolStripSeparator
+        Me.mnuFileSeparator2 = New System.Windows.Forms.ToolStripSeparator
+        Me.mnuFileLock = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuFileExitSeparator = New System.Windows.Forms.ToolStripSeparator
+        Me.mnuFileExit = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuFileExport = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuFileExportHTML = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuFileExportXML = New System.Windows.Forms.ToolStripMenuItem
@@ -84,7 +88,7 @@ Partial Class frmMain
         '
         'mnuFile
         '
-        Me.mnuFile.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFileNew, Me.mnuFileOpen, Me.mnuFileSave, Me.mnuFileSaveAs, Me.mnuFileSeparator1, Me.mnuFileExport, Me.mnuFilePrintPreview, Me.mnuFilePrint, Me.mnuFileMRUSeparator})
+        Me.mnuFile.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFileNew, Me.mnuFileOpen, Me.mnuFileSave, Me.mnuFileSaveAs, Me.mnuFileSeparator1, Me.mnuFileExport, Me.mnuFilePrintPreview, Me.mnuFilePrint, Me.mnuFileSeparator2, Me.mnuFileLock, Me.mnuFileMRUSeparator, Me.mnuFileExitSeparator, Me.mnuFileExit})
         Me.mnuFile.Name = "mnuFile"
         Me.mnuFile.Text = "&File"
         '
@@ -164,6 +168,25 @@ Partial Class frmMain
         '
         Me.mnuHelpAbout.Name = "mnuHelpAbout"
         Me.mnuHelpAbout.Text = "&About..."
+        '
+        'mnuFileSeparator2
+        '
+        Me.mnuFileSeparator2.Name = "mnuFileSeparator2"
+        '
+        'mnuFileLock
+        '
+        Me.mnuFileLock.Name = "mnuFileLock"
+        Me.mnuFileLock.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.L), System.Windows.Forms.Keys)
+        Me.mnuFileLock.Text = "&Lock"
+        '
+        'mnuFileExitSeparator
+        '
+        Me.mnuFileExitSeparator.Name = "mnuFileExitSeparator"
+        '
+        'mnuFileExit
+        '
+        Me.mnuFileExit.Name = "mnuFileExit"
+        Me.mnuFileExit.Text = "E&xit"
         '
         'mnuSecret
         '
@@ -343,6 +366,7 @@ Partial Class frmMain
         Me.Controls.Add(Me.ssMain)
         Me.Controls.Add(Me.tsMain)
         Me.Controls.Add(Me.msMain)
+        Me.KeyPreview = True
         Me.MainMenuStrip = Me.msMain
         Me.Name = "frmMain"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
@@ -372,6 +396,10 @@ Partial Class frmMain
     Friend WithEvents mnuToolsOptions As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuHelpRegister As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuHelpAbout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFileSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuFileLock As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFileExitSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuFileExit As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuSecret As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuSecretNew As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuSecretEdit As System.Windows.Forms.ToolStripMenuItem
