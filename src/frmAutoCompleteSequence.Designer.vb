@@ -156,7 +156,7 @@
         Me.Controls.Add(Me.tbActions)
         Me.Controls.Add(Me.btnCancel)
         Me.Controls.Add(Me.btnHelp)
-        Me.Controls.Add(Me.cbActions)
+        Me.GroupBox2.Controls.Add(Me.cbActions)
         Me.Controls.Add(Me.GroupBox2)
         Me.Controls.Add(Me.btnOK)
         Me.Controls.Add(Me.btnAutoSequenceInfo)
