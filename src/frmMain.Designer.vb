@@ -357,6 +357,7 @@ Partial Class frmMain
         '
         Me.ppdMain.ClientSize = New System.Drawing.Size(600, 500)
         Me.ppdMain.Name = "ppdMain"
+        Me.ppdMain.Text = "Print Preview"
         '
         'frmMain
         '

@@ -76,9 +76,9 @@ Public Class FileTests
     End Sub
 
     <Fact>
-    Public Sub RecentFileOpensAndMovesToTheTop()
+    Public Sub RecentFileOpensMovesToTheTopAndSavesToItsOwnName()
         Dim aMain As frmMain = StartMain()
-        Dim sFirst As String = TempFile("first.sct")
+        Dim sFirst As String = TempFile("First.sct")
         Dim sSecond As String = TempFile("second.sct")
         aMain.Workspace = TwoSecrets()
         AnswerPassword("one")
@@ -89,12 +89,14 @@ Public Class FileTests
 
         Dim aItems As ToolStripItemCollection = aMain.mnuFile.DropDownItems
         Dim iTop As Integer = aItems.IndexOf(aMain.mnuFileMRUSeparator) + 1
-        Assert.Equal({sSecond, sFirst}, {aItems(iTop).Tag, aItems(iTop + 1).Tag})
+        Assert.Equal({sSecond, sFirst.ToLower}, {CStr(aItems(iTop).Tag), CStr(aItems(iTop + 1).Tag)})
         AnswerPassword("one")
         aItems(iTop + 1).PerformClick()
         Assert.Equal(2, aMain.Workspace.Count)
-        Assert.Equal({sFirst, sSecond}, {aItems(iTop).Tag, aItems(iTop + 1).Tag})
+        Assert.Equal({sFirst.ToLower, sSecond}, {CStr(aItems(iTop).Tag), CStr(aItems(iTop + 1).Tag)})
         Assert.Equal(sFirst, GetSetting(Application.ProductName, "Settings", "Startup_LastUsedFile"))
+        aMain.mnuFileSave.PerformClick()
+        Assert.DoesNotContain(sFirst.ToLower, Directory.GetFiles(Path.GetDirectoryName(sFirst)))
 
         File.Delete(sSecond)
         AnswerMessage("OK")
