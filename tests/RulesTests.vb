@@ -47,10 +47,7 @@ Public Class RulesTests
 
         g_AppOptions.ConfirmProgramExit = False
         g_AppOptions.AutoSaveWhenExit = False
-        Answer(Of frmSecret)(Sub(f)
-                                 f.tbSecretName.Text = "unsaved"
-                                 f.btnOK.PerformClick()
-                             End Sub)
+        AnswerSecretName("unsaved")
         aMain.mnuSecretNew.PerformClick()
         Dim aTitle As Func(Of String) = AnswerMessage("Cancel")
         aMain.mnuFileExit.PerformClick()

@@ -20,10 +20,7 @@ Public Class SecretTests
     Public Sub NewSecretJoinsTheListOnceAndOnlyOnOK()
         Dim aMain As frmMain = MainWith()
         Assert.False(aMain.tsbEdit.Enabled)
-        Answer(Of frmSecret)(Sub(f)
-                                 f.tbSecretName.Text = "mail"
-                                 f.btnOK.PerformClick()
-                             End Sub)
+        AnswerSecretName("mail")
         aMain.mnuSecretNew.PerformClick()
         Assert.Equal({"mail"}, Names(aMain))
 
@@ -48,10 +45,7 @@ Public Class SecretTests
     <Fact>
     Public Sub EditRenamesAndCancelOrCloseKeeps()
         Dim aMain As frmMain = MainWith("old", "other")
-        Answer(Of frmSecret)(Sub(f)
-                                 f.tbSecretName.Text = "new"
-                                 f.btnOK.PerformClick()
-                             End Sub)
+        AnswerSecretName("new")
         aMain.mnuSecretEdit.PerformClick()
         Assert.Equal({"new", "other"}, Names(aMain))
         Assert.Equal(2, aMain.Workspace.Count)

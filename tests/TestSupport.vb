@@ -86,6 +86,14 @@ Friend Module TestSupport
                     End Sub)
     End Sub
 
+    ' Names the secret in the next secret dialog and confirms it.
+    Friend Sub AnswerSecretName(ByVal sName As String)
+        Answer(Of frmSecret)(Sub(f)
+                                 f.tbSecretName.Text = sName
+                                 f.btnOK.PerformClick()
+                             End Sub)
+    End Sub
+
     ' Answers the unlock dialog with this password.
     Friend Sub AnswerPassword(ByVal sPassword As String)
         Answer(Of frmUnlock)(Sub(f)

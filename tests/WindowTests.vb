@@ -48,10 +48,7 @@ Public Class WindowTests
         Dim sFile As String = TempFile("exit.sct")
         Dim aMain As frmMain = MainWithFile(sFile, "secret")
         g_AppOptions.ConfirmProgramExit = False
-        Answer(Of frmSecret)(Sub(f)
-                                 f.tbSecretName.Text = "added"
-                                 f.btnOK.PerformClick()
-                             End Sub)
+        AnswerSecretName("added")
         aMain.mnuSecretNew.PerformClick()
         aMain.Location = New Point(140, 90)
         aMain.Size = New Size(500, 400)
