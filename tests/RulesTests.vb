@@ -41,7 +41,7 @@ Public Class RulesTests
         Dim aMain As frmMain = StartMain()
         g_AppOptions.OnCloseMinimize = True
         aMain.Close()
-        Wait(500)
+        WaitFor(Function() aMain.WindowState = FormWindowState.Minimized)
         Assert.Equal(FormWindowState.Minimized, aMain.WindowState)
         aMain.WindowState = FormWindowState.Normal
 

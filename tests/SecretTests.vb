@@ -95,7 +95,8 @@ Public Class SecretTests
         g_AppOptions.ClearClipboardSeconds = 1
         aMain.tsbCopyPassword.PerformClick()
         Assert.Equal("a-pass", Clipboard.GetText())
-        Wait(2500)
+        WaitFor(Function() Clipboard.GetText() = "")
+        WaitFor(Function() aMain.tsslMessage.Text.StartsWith("The clipboard does not"))
         Assert.Equal("", Clipboard.GetText())
         Assert.Equal("The clipboard does not contain any sensitive data.", aMain.tsslMessage.Text)
         aMain.Dispose()

@@ -125,10 +125,11 @@ Friend Module TestSupport
         Return sFile
     End Function
 
-    ' Pumps messages for a while, so timers and other threads can act.
-    Friend Sub Wait(ByVal iMilliseconds As Integer)
-        Dim dtEnd As Date = Now.AddMilliseconds(iMilliseconds)
-        Do While Now < dtEnd
+    ' Pumps messages, so timers, other threads and the window manager can act, until the
+    ' condition holds or ten seconds have passed.
+    Friend Sub WaitFor(ByVal aCondition As Func(Of Boolean))
+        Dim dtEnd As Date = Now.AddSeconds(10)
+        Do Until aCondition() Or Now > dtEnd
             Application.DoEvents()
             Threading.Thread.Sleep(20)
         Loop

@@ -36,7 +36,7 @@ Public Class WindowTests
         g_AppOptions.EscapeKeypressAction = 1
         GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
             .Invoke(aMain, New Object() {New KeyEventArgs(Keys.Escape)})
-        Wait(500)
+        WaitFor(Function() aMain.WindowState = FormWindowState.Minimized)
         Assert.Equal(FormWindowState.Minimized, aMain.WindowState)
         Assert.Equal(0, aMain.lvSecrets.Items.Count)
         Assert.True(aMain.mnuFileLock.Checked)
