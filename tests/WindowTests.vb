@@ -44,6 +44,21 @@ Public Class WindowTests
     End Sub
 
     <Fact>
+    Public Sub TheTrayIconStandsInForTheMinimizedWindow()
+        Dim aMain As frmMain = StartMain()
+        g_AppOptions.MinimizeToSystemTray = True
+        aMain.WindowState = FormWindowState.Minimized
+        WaitFor(Function() Not aMain.Visible)
+        Assert.True(aMain.niMain.Visible)
+        GetType(NotifyIcon).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
+            .Invoke(aMain.niMain, New Object() {EventArgs.Empty})
+        WaitFor(Function() aMain.WindowState = FormWindowState.Normal)
+        Assert.True(aMain.Visible)
+        Assert.False(aMain.niMain.Visible)
+        aMain.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub ExitSavesAChangedWorkspaceAndThePlace()
         Dim sFile As String = TempFile("exit.sct")
         Dim aMain As frmMain = MainWithFile(sFile, "secret")
