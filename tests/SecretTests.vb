@@ -115,6 +115,8 @@ Public Class SecretTests
         aMain.mnuSecretAutoComplete.PerformClick()
         Assert.Equal(2, iCount)
         Assert.Equal({"Sending <tab> 1", "Sending <Username> 1"}, colSteps)
+        ' Closed, not hidden: on Mono a hidden window keeps the keyboard from the main window.
+        Assert.Empty(Application.OpenForms.OfType(Of frmAutoCompleteRun))
         aMain.Dispose()
     End Sub
 
