@@ -45,16 +45,22 @@ Public Class WindowTests
 
     <Fact>
     Public Sub TheTrayIconStandsInForTheMinimizedWindow()
-        Dim aMain As frmMain = StartMain()
+        Dim aMain As frmMain = MainWithFile(TempFile("tray.sct"), "secret")
         g_AppOptions.MinimizeToSystemTray = True
-        aMain.WindowState = FormWindowState.Minimized
-        WaitFor(Function() Not aMain.Visible)
-        Assert.True(aMain.niMain.Visible)
-        GetType(NotifyIcon).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
-            .Invoke(aMain.niMain, New Object() {EventArgs.Empty})
-        WaitFor(Function() aMain.WindowState = FormWindowState.Normal)
-        Assert.True(aMain.Visible)
-        Assert.False(aMain.niMain.Visible)
+        ' Each restore from the tray asks for the password, every time.
+        For i As Integer = 1 To 2
+            aMain.WindowState = FormWindowState.Minimized
+            WaitFor(Function() Not aMain.Visible)
+            Assert.True(aMain.niMain.Visible)
+            Assert.Equal(0, aMain.lvSecrets.Items.Count)
+            AnswerPassword("secret")
+            GetType(NotifyIcon).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
+                .Invoke(aMain.niMain, New Object() {EventArgs.Empty})
+            WaitFor(Function() aMain.lvSecrets.Items.Count = 1)
+            Assert.True(aMain.Visible)
+            Assert.False(aMain.niMain.Visible)
+            Assert.Equal(1, aMain.lvSecrets.Items.Count)
+        Next
         aMain.Dispose()
     End Sub
 
