@@ -77,8 +77,15 @@ Public Class WindowTests
         Assert.True(aMain.IsDisposed Or Not aMain.Visible)
         Assert.Contains("<secretname>added</secretname>", DecryptString(File.ReadAllText(sFile), "secret"))
 
+        ' Started with -boot, the next window is minimized and comes back at the kept place.
+        g_BootLoading = True
         Dim aNext As New frmMain
         aNext.Show()
+        WaitFor(Function() aNext.WindowState = FormWindowState.Minimized)
+        g_BootLoading = False
+        Assert.Equal(FormWindowState.Minimized, aNext.WindowState)
+        aNext.WindowState = FormWindowState.Normal
+        WaitFor(Function() aNext.Location = New Point(140, 90))
         Assert.Equal(New Point(140, 90), aNext.Location)
         Assert.Equal(New Size(500, 400), aNext.Size)
         aNext.Dispose()
