@@ -89,11 +89,11 @@ Public Class FileTests
 
         Dim aItems As ToolStripItemCollection = aMain.mnuFile.DropDownItems
         Dim iTop As Integer = aItems.IndexOf(aMain.mnuFileMRUSeparator) + 1
-        Assert.Equal({sSecond, sFirst.ToLower}, {CStr(aItems(iTop).Tag), CStr(aItems(iTop + 1).Tag)})
+        Assert.Equal({sSecond.ToLower, sFirst.ToLower}, {CStr(aItems(iTop).Tag), CStr(aItems(iTop + 1).Tag)})
         AnswerPassword("one")
         aItems(iTop + 1).PerformClick()
         Assert.Equal(2, aMain.Workspace.Count)
-        Assert.Equal({sFirst.ToLower, sSecond}, {CStr(aItems(iTop).Tag), CStr(aItems(iTop + 1).Tag)})
+        Assert.Equal({sFirst.ToLower, sSecond.ToLower}, {CStr(aItems(iTop).Tag), CStr(aItems(iTop + 1).Tag)})
         Assert.Equal(sFirst, GetSetting(Application.ProductName, "Settings", "Startup_LastUsedFile"))
         aMain.mnuFileSave.PerformClick()
         Assert.DoesNotContain(sFirst.ToLower, Directory.GetFiles(Path.GetDirectoryName(sFirst)))
@@ -101,7 +101,7 @@ Public Class FileTests
         File.Delete(sSecond)
         AnswerMessage("OK")
         aItems(iTop + 1).PerformClick()
-        Assert.DoesNotContain(sSecond, aItems.Cast(Of ToolStripItem).Select(Function(x) CStr(x.Tag)))
+        Assert.DoesNotContain(sSecond.ToLower, aItems.Cast(Of ToolStripItem).Select(Function(x) CStr(x.Tag)))
         aMain.Dispose()
     End Sub
 

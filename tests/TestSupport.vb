@@ -116,8 +116,8 @@ Friend Module TestSupport
         aTimer.Start()
     End Sub
 
-    ' A file in a folder of this run's own, whose path is all lowercase but for the name.
-    Private ReadOnly m_TempFolder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath, "secretcaretaker-" & Diagnostics.Process.GetCurrentProcess.Id)).FullName
+    ' A file in a folder of this run's own, whose name has capitals, as ~/Documents has.
+    Private ReadOnly m_TempFolder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath, "SecretCaretaker-" & Diagnostics.Process.GetCurrentProcess.Id)).FullName
 
     Friend Function TempFile(ByVal sName As String) As String
         Dim sFile As String = Path.Combine(m_TempFolder, sName)
