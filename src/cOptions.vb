@@ -113,9 +113,14 @@ Public Class cOptions
         Column_Created = CBool(GetSetting(AppName, "Settings", "Column_Created", "-1"))
         Column_LastModified = CBool(GetSetting(AppName, "Settings", "Column_LastModified", "-1"))
 
-        ' Text settings default to empty and are stored exactly as typed.
+        ' Text settings default to empty and are stored exactly as typed, except the password,
+        ' which SaveOptions stores protected; one stored in plain text before is read as it is.
         Default_UserName = GetSetting(AppName, "Settings", "Default_UserName", "")
         Default_Password = GetSetting(AppName, "Settings", "Default_Password", "")
+        Try
+            Default_Password = UnprotectString(Default_Password)
+        Catch
+        End Try
         Default_NeverExpire = CBool(GetSetting(AppName, "Settings", "Default_NeverExpire", "-1"))
         Default_DaysToLive = CInt(GetSetting(AppName, "Settings", "Default_DaysToLive", "30"))
         ' Registry value names ignore case, so this reads the value that SaveOptions writes as
@@ -181,7 +186,7 @@ Public Class cOptions
         SaveSetting(AppName, "Settings", "Column_LastModified", IIf(Column_LastModified = True, "-1", "0").ToString)
 
         SaveSetting(AppName, "Settings", "Default_UserName", Default_UserName)
-        SaveSetting(AppName, "Settings", "Default_Password", Default_Password)
+        SaveSetting(AppName, "Settings", "Default_Password", ProtectString(Default_Password))
         SaveSetting(AppName, "Settings", "Default_NeverExpire", IIf(Default_NeverExpire = True, "-1", "0").ToString)
         SaveSetting(AppName, "Settings", "Default_DaysToLive", Default_DaysToLive.ToString)
         SaveSetting(AppName, "Settings", "Default_GeneratePassword", IIf(Default_GeneratePassword = True, "-1", "0").ToString)

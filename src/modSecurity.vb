@@ -160,6 +160,16 @@ Module modSecurity
     End Function
 
     '-----------------------------------------------
+    ' A setting that holds a password is kept protected for this user (DPAPI), as Base64 text.
+    Public Function ProtectString(ByVal sText As String) As String
+        Return Convert.ToBase64String(ProtectedData.Protect(Encoding.UTF8.GetBytes(sText), Nothing, DataProtectionScope.CurrentUser))
+    End Function
+
+    Public Function UnprotectString(ByVal sText As String) As String
+        Return Encoding.UTF8.GetString(ProtectedData.Unprotect(Convert.FromBase64String(sText), Nothing, DataProtectionScope.CurrentUser))
+    End Function
+
+    '-----------------------------------------------
     ' The workspace file's cipher. The key is derived from the whole password with a random salt;
     ' the salt and a random IV stand in front of the encrypted text.
     Public Function EncryptString(ByVal sText As String, ByVal sPassword As String) As String

@@ -11,6 +11,7 @@ Public Class ToolsTests
                                   f.nudClearClipboardSeconds.Text = "45"
                                   f.btnExpiredPasswordColor.BackColor = Color.Blue
                                   f.cbColumn_URL.Checked = False
+                                  f.tbDefault_Password.Text = "dflt-Secret1"
                                   f.btnOK.PerformClick()
                               End Sub)
         aMain.mnuToolsOptions.PerformClick()
@@ -19,6 +20,8 @@ Public Class ToolsTests
         Assert.Equal(45, aStored.ClearClipboardSeconds)
         Assert.Equal(Color.Blue.ToArgb, aStored.Color_ExpiredPassword.ToArgb)
         Assert.False(aStored.Column_URL)
+        Assert.Equal("dflt-Secret1", aStored.Default_Password)
+        Assert.DoesNotContain("dflt-Secret1", GetSetting(Application.ProductName, "Settings", "Default_Password"))
         Assert.DoesNotContain("URL", aMain.lvSecrets.Columns.Cast(Of ColumnHeader).Select(Function(c) c.Text))
         Assert.Equal(6, aMain.lvSecrets.Items(0).SubItems.Count)
 
