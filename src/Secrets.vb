@@ -110,18 +110,18 @@ Public Class Secrets
                 End If
 
                 olInnerSecret.Append("<tr>")
-                olInnerSecret.Append("<td>" & olSecret.SecretName & "</td>")
-                olInnerSecret.Append("<td>" & olSecret.UserName & "</td>")
-                olInnerSecret.Append("<td>" & olSecret.Password & "</td>")
-                olInnerSecret.Append("<td>" & olSecret.URL & "</td>")
-                ' Only CRLF pairs become spaces; a lone LF stays in the cell.
-                olInnerSecret.Append("<td>" & Replace(olSecret.Nota, vbCrLf, " ") & "</td>")
+                olInnerSecret.Append("<td>" & Net.WebUtility.HtmlEncode(olSecret.SecretName) & "</td>")
+                olInnerSecret.Append("<td>" & Net.WebUtility.HtmlEncode(olSecret.UserName) & "</td>")
+                olInnerSecret.Append("<td>" & Net.WebUtility.HtmlEncode(olSecret.Password) & "</td>")
+                olInnerSecret.Append("<td>" & Net.WebUtility.HtmlEncode(olSecret.URL) & "</td>")
+                ' Only CRLF pairs become spaces; a lone LF stays in the cell. Values are HTML-encoded.
+                olInnerSecret.Append("<td>" & Net.WebUtility.HtmlEncode(Replace(olSecret.Nota, vbCrLf, " ")) & "</td>")
                 olInnerSecret.Append("<td>" & olSecret.NeverExpires.ToString & "</td>")
                 olInnerSecret.Append("<td>" & olSecret.DaysToLive.ToString & "</td>")
                 ' "/" in a format string is the current culture's date separator. On a culture
                 ' that uses ".", 2024/03/05 comes out as 2024.03.05.
                 olInnerSecret.Append("<td>" & Format(olSecret.StartDate, "yyyy/MM/dd") & "</td>")
-                olInnerSecret.Append("<td>" & olSecret.AutoCompleteSequence & "</td>")
+                olInnerSecret.Append("<td>" & Net.WebUtility.HtmlEncode(olSecret.AutoCompleteSequence) & "</td>")
                 olInnerSecret.Append("<td>" & Format(olSecret.Created, "yyyy-MM-dd") & "</td>")
                 olInnerSecret.Append("<td>" & Format(olSecret.LastModified, "yyyy-MM-dd") & "</td>")
                 olInnerSecret.Append("</tr>")

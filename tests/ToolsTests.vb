@@ -62,6 +62,7 @@ Public Class ToolsTests
     Public Sub ExportsWriteTheGeneratedText()
         Dim aMain As frmMain = StartMain()
         aMain.Workspace.Add("a", NewSecret("a", 20))
+        aMain.Workspace("a").AutoCompleteSequence = "<tab><username>"
         Dim aExports As New Dictionary(Of ToolStripMenuItem, String) From {
             {aMain.mnuFileExportHTML, aMain.Workspace.GenerateHTML},
             {aMain.mnuFileExportXML, aMain.Workspace.GenerateXML},
@@ -72,6 +73,7 @@ Public Class ToolsTests
             aExport.Key.PerformClick()
             Assert.Equal(aExport.Value, File.ReadAllText(sFile))
         Next
+        Assert.Contains("<td>&lt;tab&gt;&lt;username&gt;</td>", aExports(aMain.mnuFileExportHTML))
         aMain.Dispose()
     End Sub
 
