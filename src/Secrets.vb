@@ -229,16 +229,17 @@ Public Class Secrets
                     olInnerSecret.Append("""LastModified""" & vbCrLf)
                 End If
 
-                olInnerSecret.Append("""" & olSecret.SecretName & """;")
-                olInnerSecret.Append("""" & olSecret.UserName & """;")
-                olInnerSecret.Append("""" & olSecret.Password & """;")
-                olInnerSecret.Append("""" & olSecret.URL & """;")
-                ' CRLF inside Nota becomes a space so a record stays on one line.
-                olInnerSecret.Append("""" & Replace(olSecret.Nota, vbCrLf, " ") & """;")
+                olInnerSecret.Append("""" & Replace(olSecret.SecretName, """", """""") & """;")
+                olInnerSecret.Append("""" & Replace(olSecret.UserName, """", """""") & """;")
+                olInnerSecret.Append("""" & Replace(olSecret.Password, """", """""") & """;")
+                olInnerSecret.Append("""" & Replace(olSecret.URL, """", """""") & """;")
+                ' CRLF inside Nota becomes a space so a record stays on one line. A quote inside a
+                ' value is doubled.
+                olInnerSecret.Append("""" & Replace(Replace(olSecret.Nota, vbCrLf, " "), """", """""") & """;")
                 olInnerSecret.Append("""" & olSecret.NeverExpires.ToString & """;")
                 olInnerSecret.Append("""" & olSecret.DaysToLive.ToString & """;")
                 olInnerSecret.Append("""" & Format(olSecret.StartDate, "yyyy/MM/dd") & """;")
-                olInnerSecret.Append("""" & olSecret.AutoCompleteSequence & """;")
+                olInnerSecret.Append("""" & Replace(olSecret.AutoCompleteSequence, """", """""") & """;")
                 olInnerSecret.Append("""" & Format(olSecret.Created, "yyyy/MM/dd") & """;")
                 olInnerSecret.Append("""" & Format(olSecret.LastModified, "yyyy/MM/dd") & """" & vbCrLf)
                 olSecret = Nothing
