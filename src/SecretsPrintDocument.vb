@@ -162,7 +162,8 @@ Public Class SecretsPrintDocument
     ''' <summary>
     ''' A zero SizeF means no layout bounds, so numLines counts explicit line breaks. For example,
     ''' "a" &amp; vbCrLf &amp; "b" gives 2. An empty string gives 0, which is raised to 1 to match
-    ''' the one-line box in PrintNote.
+    ''' the one-line box in PrintNote. Mono gives 0 for every string; there the lines are counted
+    ''' from the measured height.
     ''' </summary>
     Private Function GetLineCountForString(ByVal e As System.Drawing.Printing.PrintPageEventArgs, ByVal StringToPrint As String) As Integer
         Dim numChars As Integer
@@ -183,7 +184,7 @@ Public Class SecretsPrintDocument
         '' into the given size and the characters that would and could be printed.
         size = e.Graphics.MeasureString(StringToPrint, m_PrintFont, size, sf, numChars, numLines)
         If numLines = 0 Then
-            numLines = 1
+            numLines = Math.Max(1, CInt(size.Height / m_PrintFont.GetHeight(e.Graphics)))
         End If
         Return numLines
 

@@ -77,16 +77,24 @@ Public Class ToolsTests
         aMain.Dispose()
     End Sub
 
-    Private Function PageCount(ByVal iSecrets As Integer) As Integer
+    ' Pages printed for these secrets with this note; a print that asks for pages without end
+    ' is stopped at 20.
+    Private Function PageCount(ByVal iSecrets As Integer, Optional ByVal sNote As String = "") As Integer
         NewOptions()
         Dim aSecrets As New Secrets
         Dim i As Integer
         For i = 1 To iSecrets
             aSecrets.Add("s" & i, NewSecret("s" & i, 20))
+            aSecrets("s" & i).Nota = sNote
         Next
         Dim aController As New PreviewPrintController
         Dim aDocument As New SecretsPrintDocument(aSecrets)
         aDocument.PrintController = aController
+        Dim iPages As Integer = 0
+        AddHandler aDocument.PrintPage, Sub(sender, e)
+                                            iPages += 1
+                                            e.Cancel = iPages >= 20
+                                        End Sub
         aDocument.Print()
         Return aController.GetPreviewPageInfo.Length
     End Function
@@ -95,6 +103,8 @@ Public Class ToolsTests
     Public Sub PrintMakesPagesAsTheListNeeds()
         Assert.Equal(1, PageCount(2))
         Assert.True(PageCount(12) > 1)
+        ' A note's lines take room on the page.
+        Assert.Equal(2, PageCount(4, String.Join(vbCrLf, Enumerable.Repeat("line", 12))))
     End Sub
 
 End Class
