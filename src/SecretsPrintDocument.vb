@@ -152,18 +152,18 @@ Public Class SecretsPrintDocument
         If StringToPrint.Length = 0 Then
             StringToPrint = " "
         End If
-        ' Measured with no width limit, so the box height reflects explicit line breaks only.
-        olSZ = e.Graphics.MeasureString(StringToPrint, m_PrintFont)
+        ' Measured at the print width, so the box is as tall as the wrapped lines.
+        olSZ = e.Graphics.MeasureString(StringToPrint, m_PrintFont, m_intPrintWidth)
         e.Graphics.DrawRectangle(Pens.Black, m_intLMargin, iTopPosition, m_intPrintWidth, olSZ.Height)
         Dim rect As New RectangleF(m_intLMargin, iTopPosition, m_intPrintWidth, olSZ.Height)
         e.Graphics.DrawString(StringToPrint, m_PrintFont, m_PrintBrush, rect)
     End Sub
 
     ''' <summary>
-    ''' A zero SizeF means no layout bounds, so numLines counts explicit line breaks. For example,
-    ''' "a" &amp; vbCrLf &amp; "b" gives 2. An empty string gives 0, which is raised to 1 to match
-    ''' the one-line box in PrintNote. Mono gives 0 for every string; there the lines are counted
-    ''' from the measured height.
+    ''' The layout is the print width with no height limit, so numLines counts explicit line breaks
+    ''' and wrapped lines. For example, "a" &amp; vbCrLf &amp; "b" gives 2. An empty string gives 0,
+    ''' which is raised to 1 to match the one-line box in PrintNote. Mono gives 0 for every string;
+    ''' there the lines are counted from the measured height.
     ''' </summary>
     Private Function GetLineCountForString(ByVal e As System.Drawing.Printing.PrintPageEventArgs, ByVal StringToPrint As String) As Integer
         Dim numChars As Integer
@@ -174,10 +174,10 @@ Public Class SecretsPrintDocument
 
         '' Create a size to pass the string to the MeasureString method along
         '' with the Font so that we can get the height and width of the string
-        '' if printed in this font.  Pass a zero for width as we want to know
-        '' how wide the string would be.  Pass a zero for height as we will
+        '' if printed in this font.  Pass the print width, where the note
+        '' wraps.  Pass a zero for height as we will
         '' get the size of the string back from the method.
-        Dim size As New SizeF()
+        Dim size As New SizeF(m_intPrintWidth, 0)
 
         '' Call MeasureString passing in the entire string to be printed.  We
         '' then capture the height/width of the string if it were to be printed

@@ -103,8 +103,9 @@ Public Class ToolsTests
     Public Sub PrintMakesPagesAsTheListNeeds()
         Assert.Equal(1, PageCount(2))
         Assert.True(PageCount(12) > 1)
-        ' A note's lines take room on the page.
+        ' A note's lines, its own and those wrapped at the print width, take room on the page.
         Assert.Equal(2, PageCount(4, String.Join(vbCrLf, Enumerable.Repeat("line", 12))))
+        Assert.Equal(2, PageCount(3, String.Join(" ", Enumerable.Range(1, 120).Select(Function(n) "word" & n))))
     End Sub
 
 End Class
