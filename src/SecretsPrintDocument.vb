@@ -91,7 +91,9 @@ Public Class SecretsPrintDocument
                 ' the note's own lines are added to that. A three-line note therefore costs 13.
                 ' PrintPageNumber must count the same way.
                 iTempLineCount = 10 + GetLineCountForString(e, m_Secrets.Item(iLoopIndex).Nota)
-                If cKoetteTarget + iTempLineCount > numLines Then
+                ' The first record of a page is printed even where it does not fit, as no page
+                ' would hold it.
+                If cKoetteTarget + iTempLineCount > numLines And iLoopIndex > m_CurrentSecretIndex Then
                     '' Need to stop, store the current position,
                     '' and set the HasMorePages property to True
                     '' to request the PrintPage event be raised again.
@@ -216,8 +218,8 @@ Public Class SecretsPrintDocument
                 For iLoopIndex = 0 To m_Secrets.Count - 1
                     TempLineCount_Koette = 10 + GetLineCountForString(e, m_Secrets.Item(iLoopIndex).Nota)
                     ' A record that does not fit opens a new page whose count restarts at the two
-                    ' header lines.
-                    If cKoetteTarget + TempLineCount_Koette > LinesPerPage Then
+                    ' header lines, unless it is the first record of its page.
+                    If cKoetteTarget + TempLineCount_Koette > LinesPerPage And cKoetteTarget > 2 Then
                         m_PageCount += 1
                         cKoetteTarget = 2
                     End If

@@ -106,6 +106,8 @@ Public Class ToolsTests
         ' A note's lines, its own and those wrapped at the print width, take room on the page.
         Assert.Equal(2, PageCount(4, String.Join(vbCrLf, Enumerable.Repeat("line", 12))))
         Assert.Equal(2, PageCount(3, String.Join(" ", Enumerable.Range(1, 120).Select(Function(n) "word" & n))))
+        ' A record taller than a page is printed once, on one page.
+        Assert.Equal(1, PageCount(1, String.Join(vbCrLf, Enumerable.Repeat("line", 90))))
     End Sub
 
 End Class
