@@ -205,13 +205,12 @@ Public Class SecretsPrintDocument
     ''' </summary>
     Private Sub PrintPageNumber(ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         Dim TempLineCount_Koette As Integer
-        Dim LinesPerPage As Integer
+        Dim LinesPerPage As Single
         Dim cKoetteTarget As Integer = 2
         If m_CurrentPageNumber = 1 Then
-            Dim vStringHeight As Integer = CInt(m_PrintFont.GetHeight(e.Graphics))
-            ' The line height is rounded to a whole number before dividing. For example, 900 / 19
-            ' ≈ 47.4, which becomes 47.
-            LinesPerPage = CInt(e.MarginBounds.Height / vStringHeight)
+            Dim vStringHeight As Single = m_PrintFont.GetHeight(e.Graphics)
+            ' The same unrounded line budget as in OnPrintPage. For example, 900 / 19 ≈ 47.4.
+            LinesPerPage = e.MarginBounds.Height / vStringHeight
             m_PageCount = 1
             If m_Secrets.Count > 0 Then
                 Dim iLoopIndex As Integer
