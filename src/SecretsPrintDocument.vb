@@ -55,12 +55,12 @@ Public Class SecretsPrintDocument
         m_intTMargin = e.PageSettings.Margins.Top
         m_intBMargin = e.PageSettings.Margins.Bottom
 
-        ' Paper size comes from DefaultPageSettings, while the margins come from the page being
-        ' printed. For example, a width of 850 with margins of 100 and 100 leaves 650.
-        m_intPrintWidth = Me.DefaultPageSettings.PaperSize.Width - m_intLMargin - m_intRMargin
-        m_intPrintHeight = Me.DefaultPageSettings.PaperSize.Height - m_intTMargin - m_intBMargin
-        m_intPageWidth = Me.DefaultPageSettings.PaperSize.Width
-        m_intPageHeight = Me.DefaultPageSettings.PaperSize.Height
+        ' Sizes come from the page being printed, turned for landscape. For example, a width of
+        ' 850 with margins of 100 and 100 leaves 650.
+        m_intPrintWidth = e.MarginBounds.Width
+        m_intPrintHeight = e.MarginBounds.Height
+        m_intPageWidth = e.PageBounds.Width
+        m_intPageHeight = e.PageBounds.Height
 
         Dim fHeight As Single = m_PrintFont.GetHeight(e.Graphics)
         ' Line budget for the page. For example, a margin height of 900 with a line height of 20
