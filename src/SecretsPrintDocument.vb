@@ -44,6 +44,14 @@ Public Class SecretsPrintDocument
         m_CurrentSecretIndex = 0
     End Sub
 
+    ' The fonts and the brush of the job are released when it ends.
+    Protected Overrides Sub OnEndPrint(ByVal e As System.Drawing.Printing.PrintEventArgs)
+        MyBase.OnEndPrint(e)
+        m_Header1Font.Dispose()
+        m_PrintFont.Dispose()
+        m_PrintBrush.Dispose()
+    End Sub
+
     Protected Overrides Sub OnPrintPage(ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         MyBase.OnPrintPage(e)
 
