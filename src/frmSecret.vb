@@ -199,9 +199,12 @@ Public Class frmSecret
 
     Private Sub btnGoWithAutoComplete_Click(ByVal sender As System.Object, _
     ByVal e As System.EventArgs) Handles btnGoWithAutoComplete.Click
-        ' Runs the sequence with the values on screen, even if they have not been saved.
+        ' Runs the sequence with the values on screen, even if they have not been saved. The
+        ' secret the dialog was given stays the one that Cancel puts back.
+        Dim oGiven As Secret = oSecret
         FillSecret()
         RunAutoComplete(oSecret)
+        oSecret = oGiven
     End Sub
 
 

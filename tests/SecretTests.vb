@@ -56,6 +56,13 @@ Public Class SecretTests
         aMain.lvSecrets.Items(0).Selected = True
         Answer(Of frmSecret)(Sub(f) f.Close())
         aMain.tsbEdit.PerformClick()
+        aMain.lvSecrets.Items(0).Selected = True
+        Answer(Of frmSecret)(Sub(f)
+                                 f.tbSecretName.Text = "typed"
+                                 f.btnGoWithAutoComplete.PerformClick()
+                                 f.btnCancel.PerformClick()
+                             End Sub)
+        aMain.tsbEdit.PerformClick()
         Assert.Equal({"new", "other"}, Names(aMain))
         Assert.Equal(2, aMain.Workspace.Count)
         aMain.Dispose()
