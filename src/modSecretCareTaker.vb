@@ -47,7 +47,7 @@ Module modSecretCareTaker
 
         oSecret.RunAutoComplete()
 
-        m_aAutoCompleteForm.Close()
+        m_aAutoCompleteForm.Dispose()
         m_aAutoCompleteForm = Nothing
 
     End Sub

@@ -63,6 +63,7 @@ Public Class SecretTests
                                  f.btnCancel.PerformClick()
                              End Sub)
         aMain.tsbEdit.PerformClick()
+        Assert.Empty(Application.OpenForms.OfType(Of frmAutoCompleteRun))
         Assert.Equal({"new", "other"}, Names(aMain))
         Assert.Equal(2, aMain.Workspace.Count)
         aMain.Dispose()
