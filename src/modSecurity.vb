@@ -57,6 +57,11 @@ Module modSecurity
         End If
 
 
+        ' Starting with a letter is impossible without letters, and nothing can be picked when no
+        ' characters are allowed, so the password is then empty.
+        If Not (bnCanContainCharacters And (bnLowerCase Or bnUpperCase)) Then bnMustStartWithCharacter = False
+        If Len(sAvailableCharacters) = 0 Then Return ""
+
         Dim iDoubleChars As Integer
 
         Debug.Print("pass=" & vbCrLf & "sAvailableConsonants=" & sAvailableConsonants & _
