@@ -73,15 +73,15 @@ Module modSecurity
         Do Until sPass.Length >= iLength
             fRandom = SecureRnd()
             If Not sPass = "" And Not bMode = bnLastWasCharacter And fRandom < 0.15 Then
-                sSelect = Mid$(sAvailableConsonants, CInt(Len(sAvailableConsonants) * SecureRnd() + 1), 1)   ' pick 1 letter from this section
+                sSelect = Mid$(sAvailableConsonants, CInt(Int(Len(sAvailableConsonants) * SecureRnd())) + 1, 1)   ' pick 1 letter from this section
                 sSelect &= sSelect
                 iDoubleChars += 1
                 bnLastWasCharacter = True
             ElseIf Not bMode = bnLastWasCharacter And fRandom < 0.95 Then
-                sSelect = Mid$(sAvailableCharacters, CInt(Len(sAvailableCharacters) * SecureRnd() + 1), 1)  ' pick 1 letter from this section
+                sSelect = Mid$(sAvailableCharacters, CInt(Int(Len(sAvailableCharacters) * SecureRnd())) + 1, 1)  ' pick 1 letter from this section
                 bnLastWasCharacter = True
             Else
-                sSelect = Mid$(sAvailableVowels, CInt(Len(sAvailableVowels) * SecureRnd() + 1), 1)  ' pick 1 letter from this section
+                sSelect = Mid$(sAvailableVowels, CInt(Int(Len(sAvailableVowels) * SecureRnd())) + 1, 1)  ' pick 1 letter from this section
                 bnLastWasCharacter = False
             End If
             If sPass.Length = 0 Then
