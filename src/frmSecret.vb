@@ -128,7 +128,7 @@ Public Class frmSecret
         With oSecret
             .SecretName = tbSecretName.Text.Trim
             .UserName = tbUserName.Text.Trim
-            .Password = tbPassword.Text.Trim
+            .Password = tbPassword.Text
             .URL = tbURL.Text.Trim
             .Nota = tbNota.Text
             .NeverExpires = cbNeverExpire.Checked
@@ -180,7 +180,7 @@ Public Class frmSecret
 
     Private Sub btnPasswordCopy_Click(ByVal sender As System.Object, _
     ByVal e As System.EventArgs) Handles btnPasswordCopy.Click
-        PutContentOnClipboard(tbPassword.Text.Trim)
+        PutContentOnClipboard(tbPassword.Text)
         SetLastMessage("The clipboard contains password information.")
     End Sub
 
