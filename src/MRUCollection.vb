@@ -74,7 +74,7 @@ Public Class MRUCollection
     End Property
 
     Public Sub Remove(ByVal sFile As String)
-        m_colMRU.Remove(sFile)
+        m_colMRU.Remove(sFile.ToLower)
     End Sub
 
     Public Sub Save(ByVal sAppName As String)
@@ -84,6 +84,7 @@ Public Class MRUCollection
         MRU = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\VB and VBA Program Settings\Bravetro Secret Caretaker", True)
         ' Clearing the section first drops numbered values left over from a longer list.
         If Not (MRU Is Nothing) Then MRU.DeleteSubKey("MRU", False)
+        If Not (MRU Is Nothing) Then MRU.Close()
         MRU = Nothing
 
         If m_colMRU.Count() > m_iCapacity Then
