@@ -140,6 +140,7 @@ Public Class cOptions
         regtool = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", False)
         ' A missing value yields the "" default, so LoadOnStartup is False.
         LoadOnStartup = Not regtool.GetValue("SecretCaretaker.exe", "").ToString = ""
+        regtool.Close()
         regtool = Nothing
 
     End Sub
@@ -207,6 +208,7 @@ Public Class cOptions
             ' the options again updates the entry after the program has moved.
             regtool.SetValue("SecretCaretaker.exe", Application.ExecutablePath & " -boot")
         End If
+        regtool.Close()
         regtool = Nothing
 
     End Sub
