@@ -62,7 +62,7 @@ Module modSecretCareTaker
 
             Clipboard.SetDataObject(sData, Not g_AppOptions.ClearClipboardOnExit)
             If g_AppOptions.ClearClipboardAfterSec Then
-                m_iPastCount += 1
+                System.Threading.Interlocked.Increment(m_iPastCount)
                 Dim aThread As System.Threading.Thread
                 Dim aStart As New System.Threading.ThreadStart(AddressOf ClearClipboardContents)
                 aThread = New System.Threading.Thread(aStart)
@@ -78,8 +78,7 @@ Module modSecretCareTaker
     Public Sub ClearClipboardContents()
         Try
             System.Threading.Thread.Sleep(g_AppOptions.ClearClipboardSeconds * 1000)
-            m_iPastCount -= 1
-            If m_iPastCount = 0 Then
+            If System.Threading.Interlocked.Decrement(m_iPastCount) = 0 Then
                 Clipboard.SetDataObject("")
             End If
 
