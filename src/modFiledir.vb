@@ -35,10 +35,10 @@ Module modFileDir
     '-----------------------------------------------
     Public Sub SaveStringToFile(ByVal sFileName As String, ByVal sString As String)
         Try
-            Dim sw As New StreamWriter(sFileName, False)
-            sw.Write(sString)
-            sw.Flush()
-            sw.Close()
+            Using sw As New StreamWriter(sFileName, False)
+                sw.Write(sString)
+                sw.Flush()
+            End Using
         Catch ex As Exception
             MessageBox.Show("A problem occured while saving to a file:" & ControlChars.CrLf & ControlChars.CrLf & ex.Message.ToString, _
                             "File Save", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
