@@ -168,6 +168,7 @@ Public Class frmSecret
         If frmGP.GeneratedPassword.Length > 0 Then
             tbPassword.Text = frmGP.GeneratedPassword
         End If
+        frmGP.Dispose()
         frmGP = Nothing
 
     End Sub
@@ -194,6 +195,7 @@ Public Class frmSecret
             If Not .CancelPressed Then
                 tbAutoCompleteSequence.Text = .ActionSequence
             End If
+            .Dispose()
         End With
     End Sub
 
