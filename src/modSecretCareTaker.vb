@@ -22,6 +22,7 @@ Module modSecretCareTaker
 
             Application.Run(New frmMain())
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
 
     End Sub
