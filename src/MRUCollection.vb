@@ -83,8 +83,10 @@ Public Class MRUCollection
 
         MRU = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\VB and VBA Program Settings\Bravetro Secret Caretaker", True)
         ' Clearing the section first drops numbered values left over from a longer list.
-        If Not (MRU Is Nothing) Then MRU.DeleteSubKey("MRU", False)
-        If Not (MRU Is Nothing) Then MRU.Close()
+        If Not (MRU Is Nothing) Then
+            MRU.DeleteSubKey("MRU", False)
+            MRU.Close()
+        End If
         MRU = Nothing
 
         If m_colMRU.Count() > m_iCapacity Then
