@@ -51,23 +51,23 @@ Public Class frmGeneratePassword
         End If
 
         ' Set mixed case or a specific case
-        Dim MixedCaseUsed As Boolean
         Dim LowerCaseUsed As Boolean
+        Dim UpperCaseUsed As Boolean
         ' Mixed gives (True, True), Lower gives (True, False) and Upper gives (False, True) as the
         ' two case flags. If no case button is checked, both stay False.
         If rbMixedCase.Checked = True Then
-            MixedCaseUsed = True
             LowerCaseUsed = True
+            UpperCaseUsed = True
         ElseIf rbLowerCase.Checked = True Then
-            MixedCaseUsed = True
-            LowerCaseUsed = False
-        ElseIf rbUpperCase.Checked = True Then
-            MixedCaseUsed = False
             LowerCaseUsed = True
+            UpperCaseUsed = False
+        ElseIf rbUpperCase.Checked = True Then
+            LowerCaseUsed = False
+            UpperCaseUsed = True
         End If
 
         ' Generate the password
-        tbPassword.Text = GeneratePassword(cbCanContainCharacters.Checked, MixedCaseUsed, LowerCaseUsed, _
+        tbPassword.Text = GeneratePassword(cbCanContainCharacters.Checked, LowerCaseUsed, UpperCaseUsed, _
             cbCanContainDigits.Checked, cbCanContainSymbols.Checked, cbCanContainSpaces.Checked, cbMustStartWithACharacter.Checked, CType(nudMustContainCharacters.Text, Integer))
     End Sub
 
