@@ -56,7 +56,7 @@ Public Class SecretsPrintDocument
         MyBase.OnPrintPage(e)
 
         Dim iLoopIndex As Integer
-        Dim cKoetteTarget As Integer = 0
+        Dim iLinesUsed As Integer = 0
 
         m_intLMargin = e.PageSettings.Margins.Left
         m_intRMargin = e.PageSettings.Margins.Right
@@ -86,7 +86,7 @@ Public Class SecretsPrintDocument
 
         vTotalHeight += fHeight * 2
         ' The header uses two lines of the page budget.
-        cKoetteTarget += 2
+        iLinesUsed += 2
         '' Print page number at bottom of page
         PrintPageNumber(e)
 
@@ -101,7 +101,7 @@ Public Class SecretsPrintDocument
                 iTempLineCount = 10 + GetLineCountForString(e, m_Secrets.Item(iLoopIndex).Nota)
                 ' The first record of a page is printed even where it does not fit, as no page
                 ' would hold it.
-                If cKoetteTarget + iTempLineCount > numLines And iLoopIndex > m_CurrentSecretIndex Then
+                If iLinesUsed + iTempLineCount > numLines And iLoopIndex > m_CurrentSecretIndex Then
                     '' Need to stop, store the current position,
                     '' and set the HasMorePages property to True
                     '' to request the PrintPage event be raised again.
@@ -146,7 +146,7 @@ Public Class SecretsPrintDocument
                     ' budget in step.
                     vTotalHeight += (fHeight * GetLineCountForString(e, m_Secrets.Item(iLoopIndex).Nota))
                     vTotalHeight += fHeight
-                    cKoetteTarget += iTempLineCount
+                    iLinesUsed += iTempLineCount
                 End If
             Next
         End If
@@ -212,9 +212,9 @@ Public Class SecretsPrintDocument
     ''' header lines, then 10 plus the note lines for each record. Later pages reuse that total.
     ''' </summary>
     Private Sub PrintPageNumber(ByVal e As System.Drawing.Printing.PrintPageEventArgs)
-        Dim TempLineCount_Koette As Integer
+        Dim iTempLineCount As Integer
         Dim LinesPerPage As Single
-        Dim cKoetteTarget As Integer = 2
+        Dim iLinesUsed As Integer = 2
         If m_CurrentPageNumber = 1 Then
             Dim vStringHeight As Single = m_PrintFont.GetHeight(e.Graphics)
             ' The same unrounded line budget as in OnPrintPage. For example, 900 / 19 ≈ 47.4.
@@ -223,14 +223,14 @@ Public Class SecretsPrintDocument
             If m_Secrets.Count > 0 Then
                 Dim iLoopIndex As Integer
                 For iLoopIndex = 0 To m_Secrets.Count - 1
-                    TempLineCount_Koette = 10 + GetLineCountForString(e, m_Secrets.Item(iLoopIndex).Nota)
+                    iTempLineCount = 10 + GetLineCountForString(e, m_Secrets.Item(iLoopIndex).Nota)
                     ' A record that does not fit opens a new page whose count restarts at the two
                     ' header lines, unless it is the first record of its page.
-                    If cKoetteTarget + TempLineCount_Koette > LinesPerPage And cKoetteTarget > 2 Then
+                    If iLinesUsed + iTempLineCount > LinesPerPage And iLinesUsed > 2 Then
                         m_PageCount += 1
-                        cKoetteTarget = 2
+                        iLinesUsed = 2
                     End If
-                    cKoetteTarget += TempLineCount_Koette
+                    iLinesUsed += iTempLineCount
                 Next
 
             End If
