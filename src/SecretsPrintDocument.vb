@@ -77,8 +77,7 @@ Public Class SecretsPrintDocument
 
         Dim sf As New System.Drawing.StringFormat
         Dim vTotalHeight As Single
-        ' iLoopIndex is still 0 here, so the header sits at the top margin.
-        vTotalHeight = m_intTMargin + m_intTMargin * iLoopIndex
+        vTotalHeight = m_intTMargin
         e.Graphics.DrawString(Application.ProductName, m_Header1Font, m_PrintBrush, m_intLMargin, vTotalHeight, sf)
         Dim oDateSize As SizeF = e.Graphics.MeasureString(Now.ToLongDateString, m_PrintFont)
         ' Right-aligns the date: left margin + print width − measured width.
