@@ -79,7 +79,7 @@ Partial Class frmOptions
         Me.rbReloadLastUsedFile = New System.Windows.Forms.RadioButton
         Me.rbAlwaysLoadThisFile = New System.Windows.Forms.RadioButton
         Me.tbAlwaysLoadFile = New System.Windows.Forms.TextBox
-        Me.btnUserNameCopy = New System.Windows.Forms.Button
+        Me.btnBrowseAlwaysLoadFile = New System.Windows.Forms.Button
         Me.btnHelp = New System.Windows.Forms.Button
         Me.btnOK = New System.Windows.Forms.Button
         Me.btnCancel = New System.Windows.Forms.Button
@@ -603,7 +603,7 @@ Partial Class frmOptions
         Me.GroupBox2.Controls.Add(Me.rbReloadLastUsedFile)
         Me.GroupBox2.Controls.Add(Me.rbAlwaysLoadThisFile)
         Me.GroupBox2.Controls.Add(Me.tbAlwaysLoadFile)
-        Me.GroupBox2.Controls.Add(Me.btnUserNameCopy)
+        Me.GroupBox2.Controls.Add(Me.btnBrowseAlwaysLoadFile)
         Me.GroupBox2.Location = New System.Drawing.Point(8, 36)
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(384, 128)
@@ -643,14 +643,14 @@ Partial Class frmOptions
         Me.tbAlwaysLoadFile.TabIndex = 3
         Me.tbAlwaysLoadFile.Text = ""
         '
-        'btnUserNameCopy
+        'btnBrowseAlwaysLoadFile
         '
-        Me.btnUserNameCopy.Enabled = False
-        Me.btnUserNameCopy.Location = New System.Drawing.Point(344, 93)
-        Me.btnUserNameCopy.Name = "btnUserNameCopy"
-        Me.btnUserNameCopy.Size = New System.Drawing.Size(28, 22)
-        Me.btnUserNameCopy.TabIndex = 4
-        Me.btnUserNameCopy.Text = "..."
+        Me.btnBrowseAlwaysLoadFile.Enabled = False
+        Me.btnBrowseAlwaysLoadFile.Location = New System.Drawing.Point(344, 93)
+        Me.btnBrowseAlwaysLoadFile.Name = "btnBrowseAlwaysLoadFile"
+        Me.btnBrowseAlwaysLoadFile.Size = New System.Drawing.Size(28, 22)
+        Me.btnBrowseAlwaysLoadFile.TabIndex = 4
+        Me.btnBrowseAlwaysLoadFile.Text = "..."
         '
         'btnHelp
         '
@@ -735,7 +735,7 @@ Partial Class frmOptions
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents cbSaveWindowsSizeandPositionOnExit As System.Windows.Forms.CheckBox
     Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
-    Friend WithEvents btnUserNameCopy As System.Windows.Forms.Button
+    Friend WithEvents btnBrowseAlwaysLoadFile As System.Windows.Forms.Button
     Friend WithEvents btnOK As System.Windows.Forms.Button
     Friend WithEvents tpSecurity As System.Windows.Forms.TabPage
     Friend WithEvents cbClearClipboardOnExit As System.Windows.Forms.CheckBox

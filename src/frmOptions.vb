@@ -213,11 +213,11 @@ Public Class frmOptions
     Private Sub rbAlwaysLoadThisFile_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbAlwaysLoadThisFile.CheckedChanged
         ' The browse button is usable only with "always load this file". The path box itself stays
         ' enabled.
-        Me.btnUserNameCopy.Enabled = Me.rbAlwaysLoadThisFile.Checked
+        Me.btnBrowseAlwaysLoadFile.Enabled = Me.rbAlwaysLoadThisFile.Checked
     End Sub
 
     'Openen van het bestanddialoogvenster
-    Private Sub btnUserNameCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUserNameCopy.Click
+    Private Sub btnBrowseAlwaysLoadFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowseAlwaysLoadFile.Click
         ' Cancelling the file dialog keeps the existing path.
         If Me.ofdOptions.ShowDialog = DialogResult.OK Then
             Me.tbAlwaysLoadFile.Text = Me.ofdOptions.FileName
