@@ -8,7 +8,7 @@ Module modSecretCareTaker
     Public g_LastMessage As String
     Private WithEvents m_Secret As Secret
 
-    Private m_iPastCount As Integer
+    Private m_iPendingClears As Integer
     Private m_aAutoCompleteForm As frmAutoCompleteRun
     Private m_LastContentThatWasPutOnTheClipboard As String
 
@@ -63,7 +63,7 @@ Module modSecretCareTaker
 
             Clipboard.SetDataObject(sData, Not g_AppOptions.ClearClipboardOnExit)
             If g_AppOptions.ClearClipboardAfterSec Then
-                System.Threading.Interlocked.Increment(m_iPastCount)
+                System.Threading.Interlocked.Increment(m_iPendingClears)
                 Dim aThread As System.Threading.Thread
                 Dim aStart As New System.Threading.ThreadStart(AddressOf ClearClipboardContents)
                 aThread = New System.Threading.Thread(aStart)
@@ -79,7 +79,7 @@ Module modSecretCareTaker
     Public Sub ClearClipboardContents()
         Try
             System.Threading.Thread.Sleep(g_AppOptions.ClearClipboardSeconds * 1000)
-            If System.Threading.Interlocked.Decrement(m_iPastCount) = 0 Then
+            If System.Threading.Interlocked.Decrement(m_iPendingClears) = 0 Then
                 Clipboard.SetDataObject("")
             End If
 
