@@ -81,12 +81,12 @@ Public Class Secrets
     ''' </summary>
     Public Function GenerateHTML() As String
         Dim iSecret As Integer
-        Dim olInnerSecret As System.Text.StringBuilder
-        olInnerSecret = New StringBuilder
+        Dim olHTML As System.Text.StringBuilder
+        olHTML = New StringBuilder
 
-        olInnerSecret.Append("<h1>" & Application.ProductName & "</h1>")
-        olInnerSecret.Append(Now.ToLongDateString & "<p/><p/>")
-        olInnerSecret.Append("<table border='1' cellpadding='0' cellspacing='0' style='border-collapse: collapse' bordercolor='#111111' width='100%'>")
+        olHTML.Append("<h1>" & Application.ProductName & "</h1>")
+        olHTML.Append(Now.ToLongDateString & "<p/><p/>")
+        olHTML.Append("<table border='1' cellpadding='0' cellspacing='0' style='border-collapse: collapse' bordercolor='#111111' width='100%'>")
 
         With Me
             Dim olSecret As Secret
@@ -94,43 +94,43 @@ Public Class Secrets
                 olSecret = .Item(iSecret)
 
                 If iSecret = 0 Then
-                    olInnerSecret.Append("<tr>")
-                    olInnerSecret.Append("<td>Secretname</td>")
-                    olInnerSecret.Append("<td>Username</td>")
-                    olInnerSecret.Append("<td>Password</td>")
-                    olInnerSecret.Append("<td>URL</td>")
-                    olInnerSecret.Append("<td>Nota</td>")
-                    olInnerSecret.Append("<td>NeverExpires</td>")
-                    olInnerSecret.Append("<td>DaysToLive</td>")
-                    olInnerSecret.Append("<td>Startdate</td>")
-                    olInnerSecret.Append("<td>AutoCompleteSequence</td>")
-                    olInnerSecret.Append("<td>Created</td>")
-                    olInnerSecret.Append("<td>LastModified</td>")
-                    olInnerSecret.Append("</tr>")
+                    olHTML.Append("<tr>")
+                    olHTML.Append("<td>Secretname</td>")
+                    olHTML.Append("<td>Username</td>")
+                    olHTML.Append("<td>Password</td>")
+                    olHTML.Append("<td>URL</td>")
+                    olHTML.Append("<td>Nota</td>")
+                    olHTML.Append("<td>NeverExpires</td>")
+                    olHTML.Append("<td>DaysToLive</td>")
+                    olHTML.Append("<td>Startdate</td>")
+                    olHTML.Append("<td>AutoCompleteSequence</td>")
+                    olHTML.Append("<td>Created</td>")
+                    olHTML.Append("<td>LastModified</td>")
+                    olHTML.Append("</tr>")
                 End If
 
-                olInnerSecret.Append("<tr>")
-                olInnerSecret.Append("<td>" & Net.WebUtility.HtmlEncode(olSecret.SecretName) & "</td>")
-                olInnerSecret.Append("<td>" & Net.WebUtility.HtmlEncode(olSecret.UserName) & "</td>")
-                olInnerSecret.Append("<td>" & Net.WebUtility.HtmlEncode(olSecret.Password) & "</td>")
-                olInnerSecret.Append("<td>" & Net.WebUtility.HtmlEncode(olSecret.URL) & "</td>")
+                olHTML.Append("<tr>")
+                olHTML.Append("<td>" & Net.WebUtility.HtmlEncode(olSecret.SecretName) & "</td>")
+                olHTML.Append("<td>" & Net.WebUtility.HtmlEncode(olSecret.UserName) & "</td>")
+                olHTML.Append("<td>" & Net.WebUtility.HtmlEncode(olSecret.Password) & "</td>")
+                olHTML.Append("<td>" & Net.WebUtility.HtmlEncode(olSecret.URL) & "</td>")
                 ' Only CRLF pairs become spaces; a lone LF stays in the cell. Values are HTML-encoded.
-                olInnerSecret.Append("<td>" & Net.WebUtility.HtmlEncode(Replace(olSecret.Nota, vbCrLf, " ")) & "</td>")
-                olInnerSecret.Append("<td>" & olSecret.NeverExpires.ToString & "</td>")
-                olInnerSecret.Append("<td>" & olSecret.DaysToLive.ToString & "</td>")
+                olHTML.Append("<td>" & Net.WebUtility.HtmlEncode(Replace(olSecret.Nota, vbCrLf, " ")) & "</td>")
+                olHTML.Append("<td>" & olSecret.NeverExpires.ToString & "</td>")
+                olHTML.Append("<td>" & olSecret.DaysToLive.ToString & "</td>")
                 ' "/" in a format string is the current culture's date separator. On a culture
                 ' that uses ".", 2024/03/05 comes out as 2024.03.05.
-                olInnerSecret.Append("<td>" & Format(olSecret.StartDate, "yyyy/MM/dd") & "</td>")
-                olInnerSecret.Append("<td>" & Net.WebUtility.HtmlEncode(olSecret.AutoCompleteSequence) & "</td>")
-                olInnerSecret.Append("<td>" & Format(olSecret.Created, "yyyy-MM-dd") & "</td>")
-                olInnerSecret.Append("<td>" & Format(olSecret.LastModified, "yyyy-MM-dd") & "</td>")
-                olInnerSecret.Append("</tr>")
+                olHTML.Append("<td>" & Format(olSecret.StartDate, "yyyy/MM/dd") & "</td>")
+                olHTML.Append("<td>" & Net.WebUtility.HtmlEncode(olSecret.AutoCompleteSequence) & "</td>")
+                olHTML.Append("<td>" & Format(olSecret.Created, "yyyy-MM-dd") & "</td>")
+                olHTML.Append("<td>" & Format(olSecret.LastModified, "yyyy-MM-dd") & "</td>")
+                olHTML.Append("</tr>")
                 olSecret = Nothing
             Next
         End With
 
-        olInnerSecret.Append("</table>")
-        Return olInnerSecret.ToString
+        olHTML.Append("</table>")
+        Return olHTML.ToString
     End Function
 
     ''' <summary>
@@ -207,8 +207,8 @@ Public Class Secrets
     ''' </summary>
     Public Function GenerateCSV() As String
         Dim iSecret As Integer
-        Dim olInnerSecret As StringBuilder
-        olInnerSecret = New StringBuilder
+        Dim olCSV As StringBuilder
+        olCSV = New StringBuilder
 
         With Me
             Dim olSecret As Secret
@@ -216,37 +216,37 @@ Public Class Secrets
                 olSecret = .Item(iSecret)
 
                 If iSecret = 0 Then
-                    olInnerSecret.Append("""Secretname"";")
-                    olInnerSecret.Append("""Username"";")
-                    olInnerSecret.Append("""Password"";")
-                    olInnerSecret.Append("""URL"";")
-                    olInnerSecret.Append("""Nota"";")
-                    olInnerSecret.Append("""NeverExpires"";")
-                    olInnerSecret.Append("""DaysToLive"";")
-                    olInnerSecret.Append("""Startdate"";")
-                    olInnerSecret.Append("""AutoCompleteSequence"";")
-                    olInnerSecret.Append("""Created"";")
-                    olInnerSecret.Append("""LastModified""" & vbCrLf)
+                    olCSV.Append("""Secretname"";")
+                    olCSV.Append("""Username"";")
+                    olCSV.Append("""Password"";")
+                    olCSV.Append("""URL"";")
+                    olCSV.Append("""Nota"";")
+                    olCSV.Append("""NeverExpires"";")
+                    olCSV.Append("""DaysToLive"";")
+                    olCSV.Append("""Startdate"";")
+                    olCSV.Append("""AutoCompleteSequence"";")
+                    olCSV.Append("""Created"";")
+                    olCSV.Append("""LastModified""" & vbCrLf)
                 End If
 
-                olInnerSecret.Append("""" & Replace(olSecret.SecretName, """", """""") & """;")
-                olInnerSecret.Append("""" & Replace(olSecret.UserName, """", """""") & """;")
-                olInnerSecret.Append("""" & Replace(olSecret.Password, """", """""") & """;")
-                olInnerSecret.Append("""" & Replace(olSecret.URL, """", """""") & """;")
+                olCSV.Append("""" & Replace(olSecret.SecretName, """", """""") & """;")
+                olCSV.Append("""" & Replace(olSecret.UserName, """", """""") & """;")
+                olCSV.Append("""" & Replace(olSecret.Password, """", """""") & """;")
+                olCSV.Append("""" & Replace(olSecret.URL, """", """""") & """;")
                 ' CRLF inside Nota becomes a space so a record stays on one line. A quote inside a
                 ' value is doubled.
-                olInnerSecret.Append("""" & Replace(Replace(olSecret.Nota, vbCrLf, " "), """", """""") & """;")
-                olInnerSecret.Append("""" & olSecret.NeverExpires.ToString & """;")
-                olInnerSecret.Append("""" & olSecret.DaysToLive.ToString & """;")
-                olInnerSecret.Append("""" & Format(olSecret.StartDate, "yyyy/MM/dd") & """;")
-                olInnerSecret.Append("""" & Replace(olSecret.AutoCompleteSequence, """", """""") & """;")
-                olInnerSecret.Append("""" & Format(olSecret.Created, "yyyy/MM/dd") & """;")
-                olInnerSecret.Append("""" & Format(olSecret.LastModified, "yyyy/MM/dd") & """" & vbCrLf)
+                olCSV.Append("""" & Replace(Replace(olSecret.Nota, vbCrLf, " "), """", """""") & """;")
+                olCSV.Append("""" & olSecret.NeverExpires.ToString & """;")
+                olCSV.Append("""" & olSecret.DaysToLive.ToString & """;")
+                olCSV.Append("""" & Format(olSecret.StartDate, "yyyy/MM/dd") & """;")
+                olCSV.Append("""" & Replace(olSecret.AutoCompleteSequence, """", """""") & """;")
+                olCSV.Append("""" & Format(olSecret.Created, "yyyy/MM/dd") & """;")
+                olCSV.Append("""" & Format(olSecret.LastModified, "yyyy/MM/dd") & """" & vbCrLf)
                 olSecret = Nothing
             Next
         End With
 
-        Return olInnerSecret.ToString
+        Return olCSV.ToString
     End Function
 
     ''' <summary>
