@@ -10,15 +10,15 @@ Module modFileDir
         If sFileName.Trim.Length = 0 Then Return sFileName
         If sFileName.IndexOf("\") = 0 Then Return sFileName
         sFileName = Replace(sFileName, "\\", "??")
-        Dim sFilters() As String = Split(sFileName, "\")
+        Dim sParts() As String = Split(sFileName, "\")
         Dim sShort As String
-        If UBound(sFilters) > 2 Then
-            Dim sBeg As String = sFilters(0)
-            Dim sEnd As String = "\" & sFilters(UBound(sFilters))
+        If UBound(sParts) > 2 Then
+            Dim sBeg As String = sParts(0)
+            Dim sEnd As String = "\" & sParts(UBound(sParts))
             Dim iLoop As Integer
-            For iLoop = 1 To UBound(sFilters) - 1
-                If (sShort & "\" & sFilters(iLoop)).Length <= iMaxLength Then
-                    sShort &= "\" & sFilters(iLoop)
+            For iLoop = 1 To UBound(sParts) - 1
+                If (sShort & "\" & sParts(iLoop)).Length <= iMaxLength Then
+                    sShort &= "\" & sParts(iLoop)
                 Else
                     sShort &= "\..."
                 End If
