@@ -21,9 +21,7 @@ Module modSecurity
                                      ByVal bnContainSymbols As Boolean, ByVal bnContainSpaces As Boolean, _
                                      ByVal bnMustStartWithCharacter As Boolean, _
                                      ByVal iLength As Integer) As String
-        Dim bMode As Boolean
         Dim bnLastWasCharacter As Boolean
-        bMode = True
         bnLastWasCharacter = False
         Dim fRandom As Single
 
@@ -62,8 +60,6 @@ Module modSecurity
         If Not (bnCanContainCharacters And (bnLowerCase Or bnUpperCase)) Then bnMustStartWithCharacter = False
         If Len(sAvailableCharacters) = 0 Then Return ""
 
-        Dim iDoubleChars As Integer
-
         Debug.Print("pass=" & vbCrLf & "sAvailableConsonants=" & sAvailableConsonants & _
                         vbCrLf & "sAvailableVowels=" & sAvailableVowels & _
                         vbCrLf & "sAvailableCharacters=" & sAvailableCharacters)
@@ -72,12 +68,11 @@ Module modSecurity
         Dim sSelect As String
         Do Until sPass.Length >= iLength
             fRandom = SecureRnd()
-            If Not sPass = "" And Not bMode = bnLastWasCharacter And fRandom < 0.15 Then
+            If Not sPass = "" And Not bnLastWasCharacter And fRandom < 0.15 Then
                 sSelect = Mid$(sAvailableConsonants, CInt(Int(Len(sAvailableConsonants) * SecureRnd())) + 1, 1)   ' pick 1 letter from this section
                 sSelect &= sSelect
-                iDoubleChars += 1
                 bnLastWasCharacter = True
-            ElseIf Not bMode = bnLastWasCharacter And fRandom < 0.95 Then
+            ElseIf Not bnLastWasCharacter And fRandom < 0.95 Then
                 sSelect = Mid$(sAvailableCharacters, CInt(Int(Len(sAvailableCharacters) * SecureRnd())) + 1, 1)  ' pick 1 letter from this section
                 bnLastWasCharacter = True
             Else
