@@ -40,7 +40,7 @@ Module modFileDir
                 sw.Flush()
             End Using
         Catch ex As Exception
-            MessageBox.Show("A problem occured while saving to a file:" & ControlChars.CrLf & ControlChars.CrLf & ex.Message.ToString, _
+            MessageBox.Show("A problem occured while saving to a file:" & ControlChars.CrLf & ControlChars.CrLf & ex.Message, _
                             "File Save", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub

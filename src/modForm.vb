@@ -17,7 +17,7 @@ Module modForm
         aForm.StartPosition = FormStartPosition.Manual
         Dim aLocation As New Point
         Dim aSize As New Size
-        aLocation.X = CInt(GetSetting(Application.ProductName, aForm.Name.ToString, "X", aForm.Location.X.ToString))
+        aLocation.X = CInt(GetSetting(Application.ProductName, aForm.Name, "X", aForm.Location.X.ToString))
         aLocation.Y = CInt(GetSetting(Application.ProductName, aForm.Name, "Y", aForm.Location.Y.ToString))
         aSize.Width = CInt(GetSetting(Application.ProductName, aForm.Name, "Width", aForm.Size.Width.ToString))
         aSize.Height = CInt(GetSetting(Application.ProductName, aForm.Name, "Height", aForm.Size.Height.ToString))
