@@ -48,6 +48,7 @@ Module modSecretCareTaker
 
         oSecret.RunAutoComplete()
 
+        m_aAutoCompleteForm.Close()
         m_aAutoCompleteForm.Dispose()
         m_aAutoCompleteForm = Nothing
 

@@ -123,8 +123,9 @@ Public Class SecretTests
         aMain.mnuSecretAutoComplete.PerformClick()
         Assert.Equal(2, iCount)
         Assert.Equal({"Sending <tab> 1", "Sending <Username> 1"}, colSteps)
-        ' Closed, not hidden: on Mono a hidden window keeps the keyboard from the main window.
+        ' Closed, not hidden or only disposed: on Mono either keeps the keyboard from the main window.
         Assert.Empty(Application.OpenForms.OfType(Of frmAutoCompleteRun))
+        Assert.True(aMain.ContainsFocus)
         aMain.Dispose()
     End Sub
 
